@@ -1,0 +1,20 @@
+Public Class frmMAJ_BDD
+
+    Private Sub btnPasser_Click(sender As Object, e As EventArgs) Handles btnPasser.Click
+        Me.Close()
+    End Sub
+
+    Private Sub frmMAJ_BDD_Load(sender As Object, e As EventArgs) Handles Me.Load
+        ' The parent has to be set before CenterToParent, which centers the window on it.
+        Me.MdiParent = frmPrincipal
+        Me.CenterToParent()
+        ' Enter closes the window, skipping the wait.
+        Me.AcceptButton = btnPasser
+
+        Call MiseenFormeBouton.MSF_BUTT_DEFAULT(btnPasser)
+
+        'Assigné les evénnéments mouse de tous les boutons_______________________ 
+        AddHandler btnPasser.MouseMove, AddressOf MiseenFormeBouton.All_Controls_Mouse_Move
+        AddHandler btnPasser.MouseLeave, AddressOf MiseenFormeBouton.All_Controls_Mouse_Leave
+    End Sub
+End Class
