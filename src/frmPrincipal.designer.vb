@@ -1,5 +1,26 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class frmPrincipal
     Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Public Sub New()
+        InitializeComponent()
+    End Sub
 
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
@@ -1189,4 +1210,135 @@ Partial Class frmPrincipal
         Me.PerformLayout()
 
     End Sub
+    Friend WithEvents mnuFichier As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFiNouveauDossier As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFiAProposDossier As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuFiOuvrir As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFiFermer As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuFiUtilisateurs As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFiDroitsDaccès As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuFiImprimer As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFiAperçu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFiPrintSetup As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator19 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuFiCheminDeLaBaseDeDonnées As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFiUtilaireDeSauvegarde As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents InstallerTeamviewerToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InstallerCrystalReportsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InstallerAnydeskToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator13 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuFiQuitter As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuEdition As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuEdAnnuler As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuEdRétablir As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuEdCouper As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuEdCopier As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuEdColler As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuEdSelectionnerTout As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator17 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuEdJournal As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAffichage As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAFBarreOutils As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAfBarreEtat As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAfBarRaccoucis As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuInitialisations As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuInGestionDesExercices As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuInGestionDesRégimesDePaie As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuTraitements As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuTrAnnexe1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuTrAnnexe2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuTrAnnexe3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuTrAnnexe4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRestitutions As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReAnnexe1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReAnnexe2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReAnnexe3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReAnnexe4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuReAnnexe1Recap As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReAnnexe2Recap As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReAnnexe3Recap As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReAnnexe4Recap As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFenêtre As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFeCascade As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFeMosaiqueVerticale As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFeMosaiqueHorizontale As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFeFermerTout As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFeRéorganiser As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFeSéparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuHelp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpContents As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpIndex As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuHelpAbout As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpAboutQuanelor As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpAboutRèglement As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tlstrpBtnConnecté As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tlstrpBtnDéConnecté As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tlstrpBtnOUvrirDossier As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tlstrpBtnNouveauDossier As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tlstrpBtnUsers As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tlstrpBtnAccès As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tlstrpBtnEnregistrer As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tlstrpBtnImprimer As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tlstrpBtnAperçu As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tlstrpBtnAide As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tlstrpBtnAtteindrePremier As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tlstrpBtnAtteindrePrécédent As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tlstrpBtnAtteindreSuivant As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tlstrpBtnAtteindreDernier As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tlstrpBtnAjouter As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tlstrpBtnSupprimer As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tlstrpBtnTriCroissant As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tlstrpBtnTriDécroissant As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tlstrpBtnFiltre As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tlstrpLblChampsTriFiltre As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents tlstrpCmbChampsdeTriFiltre As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents tlstrpLblEntre As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents tlstrpTxtValeurFiltreMin As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents tlstrpLblEt As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents tlstrpTxtValeurFiltreMax As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents ToolStripVert As System.Windows.Forms.ToolStrip
+    Friend WithEvents tlstrpSaisie As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tlstrpSaTrimestre1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tlstrpSaTrimestre2 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tlstrpSaTrimestre3 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tlstrpSaTrimestre4 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents StatusStrip As System.Windows.Forms.StatusStrip
+    Friend WithEvents ToolStripStatusLabel As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents lblVersion As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents lblVersionActuelle As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents TableLayoutPanel3 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+
+    'Dossier chooser built by OpenFile
+    Friend frmListeChoixBénéficiaires As Form
+    Friend dtgvBénéficiaires As DataGridView
+    Friend btnListeAnnuler As Button
+    Friend DTS02 As DataSet
+    'Child window that receives Edition > Copier and Coller (set by frmImportExcel)
+    Public ACTIVE_FORM As Form
 End Class

@@ -1,0 +1,39 @@
+Module Mise_En_forme_Grille
+
+    ''' <summary>
+    ''' House look of a list grid, as the dossier chooser has it: white and cornsilk rows, centred
+    ''' headers, no row headers, whole rows selected, read-only.
+    ''' </summary>
+    Public Sub MISE_EN_FORME_GRILLEE(ByVal GRILLE As DataGridView)
+        With GRILLE
+            .RowsDefaultCellStyle.BackColor = Color.White
+            .AlternatingRowsDefaultCellStyle.BackColor = Color.Cornsilk
+            .ColumnHeadersDefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+            .RowHeadersVisible = False
+            .SelectionMode = DataGridViewSelectionMode.FullRowSelect
+            .AllowUserToAddRows = False
+            .AllowUserToDeleteRows = False
+            .AllowUserToResizeRows = False
+            .ReadOnly = True
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' ALIGNEMENT: 1 left, 2 centre, 3 right. The column's Name and Format are left alone.
+    ''' </summary>
+    Public Sub GESTION_COLONNES(ByVal COLONNE As DataGridViewColumn, ByVal VISIBLE As Boolean, ByVal ENTETE As String, ByVal LARGEUR As Integer, ByVal FIGEE As Boolean, ByVal ALIGNEMENT As Integer)
+        COLONNE.Visible = VISIBLE
+        COLONNE.HeaderText = ENTETE
+        COLONNE.Width = LARGEUR
+        COLONNE.Frozen = FIGEE
+        Select Case ALIGNEMENT
+            Case 1
+                COLONNE.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
+            Case 2
+                COLONNE.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+            Case 3
+                COLONNE.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        End Select
+    End Sub
+
+End Module

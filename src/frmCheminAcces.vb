@@ -1,0 +1,3 @@
+Public Class frmCheminAcces
+    Inherits System.Windows.Forms.Form
+End Class

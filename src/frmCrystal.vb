@@ -1,0 +1,4 @@
+Public Class frmCrystal
+    Inherits System.Windows.Forms.Form
+    Public UTILITAIRE As String
+End Class

@@ -1,0 +1,3 @@
+Public Class frmExercices
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Public Class frmJournalImport
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Public Class frmLancerMAJ
+    Inherits System.Windows.Forms.Form
+End Class

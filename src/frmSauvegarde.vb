@@ -1,0 +1,4 @@
+Public Class frmSauvegarde
+    Inherits System.Windows.Forms.Form
+    Public TERMINER As Boolean
+End Class

@@ -1,0 +1,4 @@
+Public Class frmTypeDonnéesAImporter
+    Inherits System.Windows.Forms.Form
+    Public ANNEXE As String
+End Class
