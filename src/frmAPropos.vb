@@ -28,6 +28,8 @@ Public Class frmAPropos
     End Sub
 
     Private Sub frmAPropos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Mono raises Load again when MdiParent is set during Load (.NET does not): that second run is skipped.
+        If Me.MdiParent IsNot Nothing Then Exit Sub
         Dim FRM As Form
 
         ' Other MDI children are closed before this form joins frmPrincipal, so only one form is

@@ -19,6 +19,8 @@ Public Class frmDeclare
 
 #Region "FORMULAIRE CHARGEMENT"
     Private Sub frmDeclare_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Mono raises Load again when MdiParent is set during Load (.NET does not): that second run is skipped.
+        If Me.MdiParent IsNot Nothing Then Exit Sub
 
         ' Propriétés du formulaire
         Me.MdiParent = frmPrincipal

@@ -30,6 +30,8 @@ Public Class frmDupliquer
     Dim SQL_DETAILS_TRIMESTRES_DEST As String
 
     Private Sub frmDupliquer_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Mono raises Load again when MdiParent is set during Load (.NET does not): that second run is skipped.
+        If Me.MdiParent IsNot Nothing Then Exit Sub
         Me.MdiParent = frmPrincipal
         Me.AcceptButton = btnValider
         Me.CancelButton = btnAnnuler

@@ -11,6 +11,8 @@ Public Class frmEtat
     Private TABLE_REGIME As String
 
     Private Sub frmEtat_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Mono raises Load again when MdiParent is set during Load (.NET does not): that second run is skipped.
+        If Me.MdiParent IsNot Nothing Then Exit Sub
         REMPLIR_COMBOBOX_REGIMES()
         ' Must follow the fill: a DropDownList accepts only a listed item. If "CNS" is listed,
         ' this fires SelectedIndexChanged and refreshes the report before Section3 is resized.

@@ -9,6 +9,8 @@ Public Class frmEtatRecap
     Public REGIME As String
 
     Private Sub frmEtatRecap_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Mono raises Load again when MdiParent is set during Load (.NET does not): that second run is skipped.
+        If Me.MdiParent IsNot Nothing Then Exit Sub
         REMPLIR_COMBOBOX_REGIMES()
 
         ' Items must already be loaded: on a drop-down list, setting Text selects only an exact

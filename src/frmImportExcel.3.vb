@@ -2,6 +2,8 @@ Partial Public Class frmImportExcel
     Inherits System.Windows.Forms.Form
 
     Private Sub frmImportExcel_Load(ByVal sender As System.Object, ByVal e As EventArgs) Handles MyBase.Load
+        ' Mono raises Load again when MdiParent is set during Load (.NET does not): that second run is skipped.
+        If Me.MdiParent IsNot Nothing Then Exit Sub
         Try
 
 

@@ -9,6 +9,8 @@ Public Class frmListeRechercheBénéficiaire
     Public FORM_BENEF As String
 
     Private Sub frmListeRechercheBénéficiaire_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Mono raises Load again when MdiParent is set during Load (.NET does not): that second run is skipped.
+        If Me.MdiParent IsNot Nothing Then Exit Sub
 
         ' The MDI parent is set before CenterToParent so the form centres on the main window.
         MdiParent = frmPrincipal

@@ -5,6 +5,8 @@ Public Class frmMAJ_BDD
     End Sub
 
     Private Sub frmMAJ_BDD_Load(sender As Object, e As EventArgs) Handles Me.Load
+        ' Mono raises Load again when MdiParent is set during Load (.NET does not): that second run is skipped.
+        If Me.MdiParent IsNot Nothing Then Exit Sub
         ' The parent has to be set before CenterToParent, which centers the window on it.
         Me.MdiParent = frmPrincipal
         Me.CenterToParent()

@@ -1,6 +1,8 @@
 Public Class frmNotificationMAJ
 
     Private Sub frmNotificationMAJ_Load(sender As Object, e As EventArgs) Handles Me.Load
+        ' Mono raises Load again when MdiParent is set during Load (.NET does not): that second run is skipped.
+        If Me.MdiParent IsNot Nothing Then Exit Sub
         Me.MdiParent = frmPrincipal
         Me.AcceptButton = btnValider
         Me.CenterToParent()

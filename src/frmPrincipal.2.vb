@@ -35,7 +35,7 @@ Partial Public Class frmPrincipal
     Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
 
 #Region " EXERCICE "
-    Private Sub menuFeExercice09_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub menuFeExercice09_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuFeExercice09.Click
         If Not menuFeExercice09.Checked Then
             menuFeExercice09.Checked = True
             My.Settings.lblExercice_En_Cours = menuFeExercice09.Text
@@ -52,12 +52,12 @@ Partial Public Class frmPrincipal
         menuFeExercice01.Checked = False
         menuFeExercice10.Checked = False
     End Sub
-    Private Sub menuFeExercice08_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub menuFeExercice08_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuFeExercice08.CheckedChanged
         For Each child As Form In Me.MdiChildren
             child.Close()
         Next
     End Sub
-    Private Sub menuFeExercice08_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub menuFeExercice08_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuFeExercice08.Click
         If Not menuFeExercice08.Checked Then
             menuFeExercice08.Checked = True
             My.Settings.lblExercice_En_Cours = menuFeExercice08.Text
@@ -75,12 +75,12 @@ Partial Public Class frmPrincipal
         menuFeExercice10.Checked = False
     End Sub
 
-    Private Sub menuFeExercice07_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub menuFeExercice07_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuFeExercice07.CheckedChanged
         For Each child As Form In Me.MdiChildren
             child.Close()
         Next
     End Sub
-    Private Sub menuFeExercice07_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub menuFeExercice07_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuFeExercice07.Click
         If Not menuFeExercice07.Checked Then
             menuFeExercice07.Checked = True
             My.Settings.lblExercice_En_Cours = menuFeExercice07.Text
@@ -97,12 +97,12 @@ Partial Public Class frmPrincipal
         menuFeExercice09.Checked = False
         menuFeExercice10.Checked = False
     End Sub
-    Private Sub menuFeExercice06_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub menuFeExercice06_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuFeExercice06.CheckedChanged
         For Each child As Form In Me.MdiChildren
             child.Close()
         Next
     End Sub
-    Private Sub menuFeExercice06_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub menuFeExercice06_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuFeExercice06.Click
         If Not menuFeExercice06.Checked Then
             menuFeExercice06.Checked = True
             My.Settings.lblExercice_En_Cours = menuFeExercice06.Text
@@ -121,12 +121,12 @@ Partial Public Class frmPrincipal
     End Sub
 
 
-    Private Sub menuFeExercice05_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub menuFeExercice05_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuFeExercice05.CheckedChanged
         For Each child As Form In Me.MdiChildren
             child.Close()
         Next
     End Sub
-    Private Sub menuFeExercice05_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub menuFeExercice05_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuFeExercice05.Click
         If Not menuFeExercice05.Checked Then
             menuFeExercice05.Checked = True
             My.Settings.lblExercice_En_Cours = menuFeExercice05.Text
@@ -144,12 +144,12 @@ Partial Public Class frmPrincipal
         menuFeExercice10.Checked = False
     End Sub
 
-    Private Sub menuFeExercice04_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub menuFeExercice04_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuFeExercice04.CheckedChanged
         For Each child As Form In Me.MdiChildren
             child.Close()
         Next
     End Sub
-    Private Sub menuFeExercice04_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub menuFeExercice04_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuFeExercice04.Click
         If Not menuFeExercice04.Checked = True Then
             menuFeExercice04.Checked = True
             My.Settings.lblExercice_En_Cours = menuFeExercice04.Text
@@ -166,12 +166,12 @@ Partial Public Class frmPrincipal
         menuFeExercice09.Checked = False
         menuFeExercice10.Checked = False
     End Sub
-    Private Sub menuFeExercice03_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub menuFeExercice03_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuFeExercice03.CheckedChanged
         For Each child As Form In Me.MdiChildren
             child.Close()
         Next
     End Sub
-    Private Sub menuFeExercice03_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub menuFeExercice03_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuFeExercice03.Click
         If Not menuFeExercice03.Checked Then
             menuFeExercice03.Checked = True
             My.Settings.lblExercice_En_Cours = menuFeExercice03.Text
@@ -189,12 +189,12 @@ Partial Public Class frmPrincipal
 
     End Sub
 
-    Private Sub menuFeExercice02_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub menuFeExercice02_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuFeExercice02.CheckedChanged
         For Each child As Form In Me.MdiChildren
             child.Close()
         Next
     End Sub
-    Private Sub menuFeExercice02_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub menuFeExercice02_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuFeExercice02.Click
         If Not menuFeExercice02.Checked Then
             menuFeExercice02.Checked = True
             My.Settings.lblExercice_En_Cours = menuFeExercice02.Text
@@ -210,14 +210,14 @@ Partial Public Class frmPrincipal
         menuFeExercice09.Checked = False
         menuFeExercice10.Checked = False
     End Sub
-    Private Sub menuFeExercice01_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub menuFeExercice01_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuFeExercice01.CheckedChanged
         ' Closes every MDI child. CheckedChanged is raised on unchecking as well as checking, so
         ' one switch of year can run this more than once; later passes find nothing left to close.
         For Each child As Form In Me.MdiChildren
             child.Close()
         Next
     End Sub
-    Private Sub menuFeExercice01_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub menuFeExercice01_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuFeExercice01.Click
         ' If the item is already checked, the setting is left unchanged, but the title is still
         ' rebuilt and the other items are still cleared.
         If Not menuFeExercice01.Checked Then
@@ -245,29 +245,29 @@ Partial Public Class frmPrincipal
 
 #End Region
 
-    Private Sub mnuReAnnexe1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuReAnnexe1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuReAnnexe1.Click
         ' frmEtat is the shared default instance, and TRIMESTRE must be set before Show. Showing
         ' an instance that is already open does not raise Load again.
         frmEtat.TRIMESTRE = "T1"
         frmEtat.Show()
     End Sub
-    Private Sub mnuReAnnexe2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuReAnnexe2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuReAnnexe2.Click
         frmEtat.TRIMESTRE = "T2"
         frmEtat.Show()
     End Sub
-    Private Sub mnuReAnnexe3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuReAnnexe3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuReAnnexe3.Click
         frmEtat.TRIMESTRE = "T3"
         frmEtat.Show()
     End Sub
-    Private Sub mnuReAnnexe4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuReAnnexe4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuReAnnexe4.Click
         frmEtat.TRIMESTRE = "T4"
         frmEtat.Show()
     End Sub
 
-    Private Sub btnValider_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnValider_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnValider.Click
         frmRéférencement.Show()
     End Sub
-    Private Sub LinkLabSite_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub LinkLabSite_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabSite.LinkClicked
         Try
             ' The link is marked visited before the launch, so it stays marked even when the
             ' launch fails.
@@ -278,7 +278,7 @@ Partial Public Class frmPrincipal
         End Try
     End Sub
 
-    Private Sub LinkLabMail_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub LinkLabMail_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabMail.LinkClicked
         Try
             LinkLabMail.LinkVisited = True
             Process.Start("mailto:commercial@editeur-logiciel.example")
@@ -287,7 +287,7 @@ Partial Public Class frmPrincipal
         End Try
     End Sub
 
-    Private Sub btnAfficherMasquer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnAfficherMasquer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAfficherMasquer.Click
         ' A height of exactly 0 is the hidden state. Any other height counts as shown.
         If TableLayoutPanel2.Height = 0 Then
             TableLayoutPanel2.Height = 250
@@ -306,7 +306,7 @@ Partial Public Class frmPrincipal
         End If
     End Sub
 
-    Private Sub frmPrincipal_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmPrincipal_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         ' This uses the same formula as btnAfficherMasquer_Click and TableLayoutPanel2_Resize. The
         ' three must change together or the button will jump between positions.
         If TableLayoutPanel2.Height = 0 Then
@@ -316,7 +316,7 @@ Partial Public Class frmPrincipal
         End If
     End Sub
 
-    Private Sub TableLayoutPanel2_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TableLayoutPanel2_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TableLayoutPanel2.Resize
         If TableLayoutPanel2.Height = 0 Then
             btnAfficherMasquer.Top = TableLayoutPanel2.Height + MenuStrip.Height
         Else
@@ -324,33 +324,33 @@ Partial Public Class frmPrincipal
         End If
     End Sub
 
-    Private Sub btnValider_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnValider_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnValider.MouseEnter
         ' MSF_BUTT_MOVE and MSF_BUTT_DEFAULT are paired on enter and leave. Removing one leaves
         ' the button in the other's look.
         MSF_BUTT_MOVE(btnValider)
     End Sub
 
-    Private Sub btnValider_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnValider_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnValider.MouseLeave
         MSF_BUTT_DEFAULT(btnValider)
     End Sub
 
-    Private Sub picFacebook_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub picFacebook_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picFacebook.MouseEnter
         picFacebook.Cursor = System.Windows.Forms.Cursors.Hand
     End Sub
 
-    Private Sub picTwitter_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub picTwitter_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picTwitter.MouseEnter
         picTwitter.Cursor = System.Windows.Forms.Cursors.Hand
     End Sub
 
-    Private Sub picLikedIn_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub picLikedIn_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picLikedIn.MouseEnter
         picLikedIn.Cursor = System.Windows.Forms.Cursors.Hand
     End Sub
 
-    Private Sub picYoutube_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub picYoutube_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picYoutube.MouseEnter
         picYoutube.Cursor = System.Windows.Forms.Cursors.Hand
     End Sub
 
-    Private Sub picFacebook_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub picFacebook_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picFacebook.Click
         Try
             ' This starts IExplore.exe by name rather than the default browser. If it cannot be
             ' started, the exception message is shown and nothing else happens.
@@ -363,7 +363,7 @@ Partial Public Class frmPrincipal
         End Try
     End Sub
 
-    Private Sub picTwitter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub picTwitter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picTwitter.Click
         Try
             Dim psi As New System.Diagnostics.ProcessStartInfo("IExplore.exe")
             psi.WindowStyle = ProcessWindowStyle.Maximized
@@ -374,7 +374,7 @@ Partial Public Class frmPrincipal
         End Try
     End Sub
 
-    Private Sub picLikedIn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub picLikedIn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picLikedIn.Click
         Try
             Dim psi As New System.Diagnostics.ProcessStartInfo("IExplore.exe")
             psi.WindowStyle = ProcessWindowStyle.Maximized
@@ -385,7 +385,7 @@ Partial Public Class frmPrincipal
         End Try
     End Sub
 
-    Private Sub picYoutube_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub picYoutube_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picYoutube.Click
         Try
             Dim psi As New System.Diagnostics.ProcessStartInfo("IExplore.exe")
             psi.WindowStyle = ProcessWindowStyle.Maximized
@@ -395,13 +395,13 @@ Partial Public Class frmPrincipal
             MsgBox(ex.Message)
         End Try
     End Sub
-    Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
         ' This reads Checked as it stands when Click is raised. With CheckOnClick set, that is
         ' already the toggled state.
         TableLayoutPanel4.Visible = ToolStripMenuItem1.Checked
     End Sub
 
-    Private Sub mnuFiCheminDeLaBaseDeDonnées_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuFiCheminDeLaBaseDeDonnées_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFiCheminDeLaBaseDeDonnées.Click
         frmCheminAcces.Show()
     End Sub
 

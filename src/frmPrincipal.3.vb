@@ -105,19 +105,19 @@ Partial Public Class frmPrincipal
         End If
     End Sub
 
-    Private Sub mnuReAnnexe1Recap_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuReAnnexe1Recap_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuReAnnexe1Recap.Click
         OUVRIR_RECAP_TRIMESTRE("T1")
     End Sub
 
-    Private Sub mnuReAnnexe2Recap_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuReAnnexe2Recap_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuReAnnexe2Recap.Click
         OUVRIR_RECAP_TRIMESTRE("T2")
     End Sub
 
-    Private Sub mnuReAnnexe3Recap_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuReAnnexe3Recap_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuReAnnexe3Recap.Click
         OUVRIR_RECAP_TRIMESTRE("T3")
     End Sub
 
-    Private Sub mnuReAnnexe4Recap_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuReAnnexe4Recap_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuReAnnexe4Recap.Click
         OUVRIR_RECAP_TRIMESTRE("T4")
     End Sub
 
@@ -133,7 +133,7 @@ Partial Public Class frmPrincipal
         frmRecapTrimestre.Show()
     End Sub
 
-    Private Sub mnuInGestionDesRégimesDePaie_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuInGestionDesRégimesDePaie_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuInGestionDesRégimesDePaie.Click
         frmDeclare.Show()
     End Sub
 
@@ -143,7 +143,7 @@ Partial Public Class frmPrincipal
             Dim m_ligne_lue_distant As String
             Dim myURL_version As String
             Dim mandone As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\RALRENIA_Version.txt"
-            myURL_version = "http://updates.example/RALRENIA_Version.txt"
+            myURL_version = My.Settings.UrlServeurMAJ & "RALRENIA_Version.txt"
             Dim myFile As System.IO.StreamReader
 
             Try
@@ -174,23 +174,23 @@ Partial Public Class frmPrincipal
         End Try
     End Sub
 
-    Private Sub mnuFiUtilaireDeSauvegarde_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuFiUtilaireDeSauvegarde_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFiUtilaireDeSauvegarde.Click
         frmSauvegarde.Show()
     End Sub
 
-    Private Sub InstallerCrystalReportsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub InstallerCrystalReportsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InstallerCrystalReportsToolStripMenuItem.Click
         ' One installer form serves every tool. UTILITAIRE must be set before Show so the form
         ' knows which tool to install.
         frmCrystal.UTILITAIRE = "CRYSTAL"
         frmCrystal.Show()
     End Sub
 
-    Private Sub InstallerTeamviewerToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub InstallerTeamviewerToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InstallerTeamviewerToolStripMenuItem.Click
         frmCrystal.UTILITAIRE = "TEAMVIEWER"
         frmCrystal.Show()
     End Sub
 
-    Private Sub InstallerAnydeskToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub InstallerAnydeskToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InstallerAnydeskToolStripMenuItem.Click
         frmCrystal.UTILITAIRE = "ANYDESK"
         frmCrystal.Show()
     End Sub

@@ -3,18 +3,73 @@ Imports ObteRio.DiversRépétitifs
 Partial Public Class frmPrincipal
     Inherits System.Windows.Forms.Form
 
-    Private Sub mnuFeMosaiqueVerticale_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    ''' <summary>
+    ''' Start-up: the product keys of the machine copied to the user, the database found or placed,
+    ''' the version and licence shown, then the Fichier menu and the toolbar enabled.
+    ''' </summary>
+    Private Sub frmPrincipal_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' A failure of the copy does not stop the start.
+        Try
+            If REGISTRE_VERIFIER_SI_LOCAL_CONTIENT_LES_CLEFS() Then REGISTRE_TRANSFERER_UNE_COPIE_DES_REGISTRES_AU_CURRENT_USER()
+        Catch ex As Exception
+        End Try
+
+        My.Settings.lblPathMDB = PATH_MDB_SELON_REGISTRE()
+        If My.Settings.lblPathMDB = "" Then
+            ' First start: the empty database that ships beside the program goes to the user's
+            ' application data folder.
+            Dim DOSSIER As String = System.Environment.GetFolderPath(System.Environment.SpecialFolder.ApplicationData) & "\Quanelor Consult\ObteRio"
+            My.Computer.FileSystem.CreateDirectory(DOSSIER)
+            PLACER_BDD_DANS_EMPLACEMENT_DEFAUT(My.Application.Info.DirectoryPath & "\ObteRio.db", DOSSIER & "\ObteRio.db")
+            My.Settings.lblPathMDB = DOSSIER & "\ObteRio.db"
+            ENREGISTRER_PATH_REGISTRE(My.Settings.lblPathMDB)
+        End If
+
+        lblVersion.Text = "Version " & My.Application.Info.Version.ToString
+        Select Case My.Settings.lblEMPType
+            Case MD55("PR")
+                lblVersionActuelle.Text = "Démo"
+            Case MD55("PME")
+                lblVersionActuelle.Text = "PME Gold"
+            Case MD55("GROUP")
+                lblVersionActuelle.Text = "GROUP Gold"
+            Case MD55("PRO")
+                lblVersionActuelle.Text = "PRO Gold"
+        End Select
+
+        mnuFichier.Enabled = True
+        ToolStripHor.Enabled = True
+
+        DETECTER_SI_NOUVELLE_MISE_AJOUR_EXISTE()
+    End Sub
+
+    Private Sub mnuFeCascade_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFeCascade.Click
+        Me.LayoutMdi(System.Windows.Forms.MdiLayout.Cascade)
+    End Sub
+
+    ''' <summary>
+    ''' Copier and Coller go to the import window when it is the active one.
+    ''' </summary>
+    Private Sub mnuEdCopier_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEdCopier.Click
+        If ACTIVE_FORM IsNot Nothing AndAlso ACTIVE_FORM Is Me.ActiveMdiChild Then CType(ACTIVE_FORM, frmImportExcel).COPYY()
+    End Sub
+
+    Private Sub mnuEdColler_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEdColler.Click
+        If ACTIVE_FORM IsNot Nothing AndAlso ACTIVE_FORM Is Me.ActiveMdiChild Then CType(ACTIVE_FORM, frmImportExcel).PASTEE()
+    End Sub
+
+    Private Sub mnuFeMosaiqueVerticale_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFeMosaiqueVerticale.Click
 
         Me.LayoutMdi(System.Windows.Forms.MdiLayout.TileVertical)
 
     End Sub
 
-    Private Sub mnuFeMosaiqueHorizontale_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuFeMosaiqueHorizontale_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFeMosaiqueHorizontale.Click
         Me.LayoutMdi(System.Windows.Forms.MdiLayout.TileHorizontal)
 
     End Sub
 
-    Private Sub mnuFeFermerTout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuFeFermerTout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFeFermerTout.Click
         Dim [oF] As Form
         ' MdiChildren returns an array, so closing forms inside the loop does not disturb the
         ' iteration.
@@ -24,26 +79,22 @@ Partial Public Class frmPrincipal
 
     End Sub
 
-    Private Sub mnuFeRéorganiser_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuFeRéorganiser_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFeRéorganiser.Click
         Me.LayoutMdi(System.Windows.Forms.MdiLayout.ArrangeIcons)
     End Sub
 
-    Private Sub mnuAFBarreOutils_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuAFBarreOutils_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuAFBarreOutils.Click
         Me.ToolStripHor.Visible = mnuAFBarreOutils.Checked
     End Sub
 
-    Private Sub mnuAfBarreEtat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuAfBarreEtat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuAfBarreEtat.Click
         Me.StatusStrip.Visible = mnuAfBarreEtat.Checked
     End Sub
 
-    Private Sub mnuAfBarRaccoucis_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuAfBarRaccoucis_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuAfBarRaccoucis.Click
         Me.ToolStripVert.Visible = mnuAfBarRaccoucis.Checked
     End Sub
-    Private Sub OpenFile(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        ' The database version table is brought up to date before any company table is read.
-        SUIVI_VERSIONS_MAJ_BDD(My.Settings.lblPathMDB, "_VERSIONS")
-
-
+    Private Sub OpenFile(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFiOuvrir.Click, tlstrpBtnOUvrirDossier.Click
         ' Every open child window is closed before another company is chosen, so none stays on
         ' screen with the previous company's data.
         Dim [oF] As Form
@@ -53,6 +104,10 @@ Partial Public Class frmPrincipal
 
         TESTER_SI_TABLE_RECAP_TRIMESTRE_EXISTE()
         CREER_TABLE_RECAP_TRIMESTRE_ET_SES_COLONNES()
+
+        ' The database version table is brought up to date once the tables it changes exist, and
+        ' before any company table is read.
+        SUIVI_VERSIONS_MAJ_BDD(My.Settings.lblPathMDB, "_VERSIONS")
         Dim OK_POUR_OUVERTURE As Boolean
         Dim W02_NbMAxRow As Integer
         Dim W02_Rows01 As DataRow
@@ -151,6 +206,11 @@ Partial Public Class frmPrincipal
             .DataSource = DTS02
             .DataMember = MATABLE
         End With
+        ' Mono's DataGridView makes no column for a Byte() field, where .NET makes an image column:
+        ' without it, the columns after the logo move back one.
+        If Not dtgvBénéficiaires.Columns.Contains("STE_LOGO") Then
+            dtgvBénéficiaires.Columns.Insert(7, New DataGridViewImageColumn With {.Name = "STE_LOGO", .DataPropertyName = "STE_LOGO"})
+        End If
         dtgvBénéficiaires.RowHeadersVisible = False
         dtgvBénéficiaires.AllowUserToAddRows = False
         dtgvBénéficiaires.AllowUserToDeleteRows = False
@@ -359,75 +419,77 @@ Partial Public Class frmPrincipal
     End Sub
 
 
-    Private Sub mnuFiNouveauDossier_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuFiNouveauDossier_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFiNouveauDossier.Click, tlstrpBtnNouveauDossier.Click
         frmAPropos.FORM_CREA_MODIF = "CREA"
         frmAPropos.Show()
     End Sub
-    Private Sub mnuFiFermer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuFiFermer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFiFermer.Click
         ' Clearing both settings leaves no company current. The title goes back to the bare
         ' application name.
         My.Settings.lblCodeDossier = ""
         My.Settings.lblRaisonDossier = ""
         Me.Text = My.Application.Info.Title.Trim()
-        ToolStripVert.Enabled = False
-        mnuInitialisations.Enabled = False
-        mnuTraitements.Enabled = False
-        mnuRestitutions.Enabled = False
+        ' The child windows are closed first: closing a quarter's entry window enables Traitements
+        ' again, and the menus are then turned off.
         Dim [oF] As Form
         For Each [oF] In Me.MdiChildren
             [oF].Close()
         Next
+        ToolStripVert.Enabled = False
+        mnuInitialisations.Enabled = False
+        mnuTraitements.Enabled = False
+        mnuRestitutions.Enabled = False
     End Sub
 
-    Private Sub mnuTrAnnexe2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuTrAnnexe2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTrAnnexe2.Click
         OUVRIR_TRIMESTRE_2()
     End Sub
 
-    Private Sub tlstrpSaAnnexe2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tlstrpSaAnnexe2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tlstrpSaTrimestre2.Click
         OUVRIR_TRIMESTRE_2()
     End Sub
 
-    Private Sub mnuFiQuitter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuFiQuitter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFiQuitter.Click
         frmSauvegarde.TERMINER = True
         frmSauvegarde.Show()
     End Sub
 
-    Private Sub tlstrpSaAnnexe3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tlstrpSaAnnexe3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tlstrpSaTrimestre3.Click
         OUVRIR_TRIMESTRE_3()
     End Sub
 
-    Private Sub tlstrpSaAnnexe4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tlstrpSaAnnexe4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tlstrpSaTrimestre4.Click
         OUVRIR_TRIMESTRE_4()
     End Sub
 
-    Private Sub mnuTrAnnexe3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuTrAnnexe3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTrAnnexe3.Click
         OUVRIR_TRIMESTRE_3()
     End Sub
 
-    Private Sub mnuTrAnnexe4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuTrAnnexe4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTrAnnexe4.Click
         OUVRIR_TRIMESTRE_4()
     End Sub
 
-    Private Sub tlstrpSaAnnexe1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tlstrpSaAnnexe1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tlstrpSaTrimestre1.Click
         OUVRIR_TRIMESTRE_1()
     End Sub
 
-    Private Sub mnuTrAnnexe1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuTrAnnexe1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTrAnnexe1.Click
         OUVRIR_TRIMESTRE_1()
     End Sub
 
 
-    Private Sub mnuEdJournal_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuEdJournal_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEdJournal.Click
         frmJournalImport.Show()
     End Sub
 
-    Private Sub mnuFiAProposDossier_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuFiAProposDossier_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFiAProposDossier.Click
         frmAPropos.FORM_CREA_MODIF = "MODIF"
         frmAPropos.Show()
     End Sub
 
 
-    Private Sub mnuInGestionDesExercices_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuInGestionDesExercices_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuInGestionDesExercices.Click
         frmExercices.Show()
 
     End Sub
@@ -436,7 +498,7 @@ Partial Public Class frmPrincipal
     ''' Changing the checked exercise closes every open function window, because those windows were
     ''' opened for the previous exercise.
     ''' </summary>
-    Private Sub menuFeExercice10_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub menuFeExercice10_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles menuFeExercice10.CheckedChanged
         'Fermer toutes les fonctions ouvertes
 
         Dim [oF] As Form
@@ -446,7 +508,7 @@ Partial Public Class frmPrincipal
     End Sub
 
 
-    Private Sub menuFeExercice10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub menuFeExercice10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuFeExercice10.Click
         ' Clicking the item that is already checked changes no setting and only refreshes the
         ' title.
         If menuFeExercice10.Checked = False Then
@@ -467,7 +529,7 @@ Partial Public Class frmPrincipal
 
     End Sub
 
-    Private Sub menuFeExercice09_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub menuFeExercice09_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuFeExercice09.CheckedChanged
 
         Dim [oF] As Form
         For Each [oF] In Me.MdiChildren

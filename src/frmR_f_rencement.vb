@@ -5,6 +5,8 @@ Public Class frmRéférencement
     Dim CODE As Double
 
     Private Sub frmRéférencement_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Mono raises Load again when MdiParent is set during Load (.NET does not): that second run is skipped.
+        If Me.MdiParent IsNot Nothing Then Exit Sub
         Me.MdiParent = frmPrincipal
         Me.CancelButton = btnAnnuler
         Me.AcceptButton = btnValider

@@ -2,6 +2,8 @@ Partial Public Class frmRecapTrimestre
     Inherits System.Windows.Forms.Form
 
     Private Sub frmRecapTrimestre_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Mono raises Load again when MdiParent is set during Load (.NET does not): that second run is skipped.
+        If Me.MdiParent IsNot Nothing Then Exit Sub
         Me.Text = "Préparation Récap. RALRENIA du Trimestre " & My.Settings.lblExercice_En_Cours & "-" & TRIMESTRE
         ' Becoming an MDI child makes Top and Left below relative to the main window's client
         ' area, so the form opens at its top-left corner.

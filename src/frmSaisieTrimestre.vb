@@ -22,6 +22,8 @@ Public Class frmSaisieTrimestre
         FERMER_TRIMESTRE_1()
     End Sub
     Private Sub frmSaisieTrimestre_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Mono raises Load again when MdiParent is set during Load (.NET does not): that second run is skipped.
+        If Me.MdiParent IsNot Nothing Then Exit Sub
         '====================================================================================================================================================
         'Initialisation des propriétés de la form
         '====================================================================================================================================================

@@ -71,6 +71,17 @@ Public Module Programme
         Return chemin
     End Function
 
+    ''' <summary>Runs SQL on a database file, with its values as parameters @0, @1, ...</summary>
+    Public Sub Sql(ByVal chemin As String, ByVal texte As String, ByVal ParamArray valeurs() As Object)
+        Using connexion As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & chemin), commande As New Mono.Data.Sqlite.SqliteCommand(texte, connexion)
+            connexion.Open()
+            For i As Integer = 0 To valeurs.Length - 1
+                commande.Parameters.AddWithValue("@" & i, valeurs(i))
+            Next
+            commande.ExecuteNonQuery()
+        End Using
+    End Sub
+
     ''' <summary>Calls a control's protected On... method, as the user's action raises it.</summary>
     Public Sub Declencher(ByVal cible As Object, ByVal methode As String, ByVal args As EventArgs)
         cible.GetType().GetMethod(methode, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {args.GetType()}, Nothing).Invoke(cible, {args})
@@ -91,10 +102,11 @@ Public MustInherit Class TestFenetres
         Messages.Clear()
         Reponses.Clear()
         Ui(Sub()
-               With ObteRio.My.Settings
-                   .Reset()
-                   .lblPathMDB = Base
-               End With
+               ObteRio.My.Settings.Reset()
+               ' The start takes the database recorded in the registry; the update server is a
+               ' closed port of this machine unless a test serves it.
+               ObteRio.Clefs_Registres.ENREGISTRER_PATH_REGISTRE(Base)
+               ObteRio.My.Settings("UrlServeurMAJ") = "http://127.0.0.1:1/"
            End Sub)
     End Sub
 
@@ -110,5 +122,41 @@ Public MustInherit Class TestFenetres
                    fenetre.Dispose()
                Next
            End Sub)
+    End Sub
+End Class
+
+''' <summary>A web server on this machine that serves the given files until it is disposed.</summary>
+Public Class ServeurLocal
+    Implements IDisposable
+    Private ReadOnly Ecoute As New Net.HttpListener
+    Public ReadOnly Adresse As String
+
+    Public Sub New(ByVal fichiers As Dictionary(Of String, Byte()))
+        Dim libre As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        libre.Start()
+        Adresse = "http://127.0.0.1:" & CType(libre.LocalEndpoint, Net.IPEndPoint).Port & "/"
+        libre.Stop()
+        Ecoute.Prefixes.Add(Adresse)
+        Ecoute.Start()
+        Dim fil As New Thread(Sub()
+                                  While Ecoute.IsListening
+                                      Try
+                                          Dim requete = Ecoute.GetContext()
+                                          Dim nom = Uri.UnescapeDataString(requete.Request.Url.AbsolutePath.TrimStart("/"c))
+                                          If fichiers.ContainsKey(nom) Then
+                                              requete.Response.OutputStream.Write(fichiers(nom), 0, fichiers(nom).Length)
+                                          Else
+                                              requete.Response.StatusCode = 404
+                                          End If
+                                          requete.Response.Close()
+                                      Catch ex As Exception
+                                      End Try
+                                  End While
+                              End Sub) With {.IsBackground = True}
+        fil.Start()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Ecoute.Close()
     End Sub
 End Class
