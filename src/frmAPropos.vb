@@ -37,10 +37,12 @@ Public Class frmAPropos
         For Each FRM In Me.MdiChildren
             FRM.Close()
         Next
-        Me.MdiParent = frmPrincipal
-
-        Me.Top = 0
-        Me.Left = 0
+        ' Mono keeps a stale window, which fails once the form is closed, for a form made an MDI child while it is shown (.NET does not): it becomes one right after.
+        Me.BeginInvoke(New MethodInvoker(Sub()
+                                             Me.MdiParent = frmPrincipal
+                                             Me.Top = 0
+                                             Me.Left = 0
+                                         End Sub))
         Me.AcceptButton = btnValider
         Me.CancelButton = btnAnnuler
 

@@ -23,8 +23,11 @@ Public Class frmDeclare
         If Me.MdiParent IsNot Nothing Then Exit Sub
 
         ' Propriétés du formulaire
-        Me.MdiParent = frmPrincipal
-        Me.CenterToParent()
+        ' Mono keeps a stale window, which fails once the form is closed, for a form made an MDI child while it is shown (.NET does not): it becomes one right after.
+        Me.BeginInvoke(New MethodInvoker(Sub()
+                                             Me.MdiParent = frmPrincipal
+                                             Me.CenterToParent()
+                                         End Sub))
         ' Enter triggers Valider even from the multiline boxes, since they do not accept Return.
         Me.AcceptButton = Me.btnValider
         Me.CancelButton = Me.btnAnnuler

@@ -32,12 +32,14 @@ Public Class frmDupliquer
     Private Sub frmDupliquer_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Mono raises Load again when MdiParent is set during Load (.NET does not): that second run is skipped.
         If Me.MdiParent IsNot Nothing Then Exit Sub
-        Me.MdiParent = frmPrincipal
+        ' Mono keeps a stale window, which fails once the form is closed, for a form made an MDI child while it is shown (.NET does not): it becomes one right after.
+        Me.BeginInvoke(New MethodInvoker(Sub()
+                                             Me.MdiParent = frmPrincipal
+                                             Me.CenterToParent()
+                                         End Sub))
         Me.AcceptButton = btnValider
         Me.CancelButton = btnAnnuler
 
-        'Centrer la fenetre par rapport au parent
-        Me.CenterToParent()
 
         Try
             cmbTrimestreSource.SelectedIndex = 0

@@ -39,8 +39,11 @@ Public Class frmEtat
 
         ' Any error here is ignored and the form opens with its default size.
         Try
-            Me.MdiParent = frmPrincipal
-            Me.Dock = DockStyle.Fill
+            ' Mono keeps a stale window, which fails once the form is closed, for a form made an MDI child while it is shown (.NET does not): it becomes one right after.
+            Me.BeginInvoke(New MethodInvoker(Sub()
+                                                 Me.MdiParent = frmPrincipal
+                                                 Me.Dock = DockStyle.Fill
+                                             End Sub))
         Catch
 
         End Try

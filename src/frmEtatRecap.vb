@@ -24,8 +24,11 @@ Public Class frmEtatRecap
 
         ' Any failure here is ignored and the form stays a standalone window.
         Try
-            Me.MdiParent = frmPrincipal
-            Me.Dock = DockStyle.Fill
+            ' Mono keeps a stale window, which fails once the form is closed, for a form made an MDI child while it is shown (.NET does not): it becomes one right after.
+            Me.BeginInvoke(New MethodInvoker(Sub()
+                                                 Me.MdiParent = frmPrincipal
+                                                 Me.Dock = DockStyle.Fill
+                                             End Sub))
         Catch ex As Exception
         End Try
     End Sub

@@ -13,8 +13,11 @@ Public Class frmListeRechercheBénéficiaire
         If Me.MdiParent IsNot Nothing Then Exit Sub
 
         ' The MDI parent is set before CenterToParent so the form centres on the main window.
-        MdiParent = frmPrincipal
-        Me.CenterToParent()
+        ' Mono keeps a stale window, which fails once the form is closed, for a form made an MDI child while it is shown (.NET does not): it becomes one right after.
+        Me.BeginInvoke(New MethodInvoker(Sub()
+                                             MdiParent = frmPrincipal
+                                             Me.CenterToParent()
+                                         End Sub))
         Me.AcceptButton = btnValider
         Me.CancelButton = btnAnnuler
         Me.Width = 700

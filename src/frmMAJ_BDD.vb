@@ -8,8 +8,11 @@ Public Class frmMAJ_BDD
         ' Mono raises Load again when MdiParent is set during Load (.NET does not): that second run is skipped.
         If Me.MdiParent IsNot Nothing Then Exit Sub
         ' The parent has to be set before CenterToParent, which centers the window on it.
-        Me.MdiParent = frmPrincipal
-        Me.CenterToParent()
+        ' Mono keeps a stale window, which fails once the form is closed, for a form made an MDI child while it is shown (.NET does not): it becomes one right after.
+        Me.BeginInvoke(New MethodInvoker(Sub()
+                                             Me.MdiParent = frmPrincipal
+                                             Me.CenterToParent()
+                                         End Sub))
         ' Enter closes the window, skipping the wait.
         Me.AcceptButton = btnPasser
 

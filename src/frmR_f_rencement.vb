@@ -7,7 +7,10 @@ Public Class frmRéférencement
     Private Sub frmRéférencement_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Mono raises Load again when MdiParent is set during Load (.NET does not): that second run is skipped.
         If Me.MdiParent IsNot Nothing Then Exit Sub
-        Me.MdiParent = frmPrincipal
+        ' Mono keeps a stale window, which fails once the form is closed, for a form made an MDI child while it is shown (.NET does not): it becomes one right after.
+        Me.BeginInvoke(New MethodInvoker(Sub()
+                                             Me.MdiParent = frmPrincipal
+                                         End Sub))
         Me.CancelButton = btnAnnuler
         Me.AcceptButton = btnValider
         btnValider.Enabled = False

@@ -27,13 +27,16 @@ Public Class frmSaisieTrimestre
         '====================================================================================================================================================
         'Initialisation des propriétés de la form
         '====================================================================================================================================================
-        Me.MdiParent = frmPrincipal
+        ' Mono keeps a stale window, which fails once the form is closed, for a form made an MDI child while it is shown (.NET does not): it becomes one right after.
+        Me.BeginInvoke(New MethodInvoker(Sub()
+                                             Me.MdiParent = frmPrincipal
+                                             Me.Top = 0
+                                             Me.Left = 0
+                                         End Sub))
         ' Enter runs Ajouter or Modifier. Escape runs Annuler, which quits or cancels depending on
         ' its caption.
         Me.AcceptButton = btnValider
         Me.CancelButton = btnAnnuler
-        Me.Top = 0
-        Me.Left = 0
         '====================================================================================================================================================
         'Redéfinition du Nom de la table du trimestre
         '====================================================================================================================================================

@@ -136,6 +136,8 @@ Public Class FenetrePrincipaleTests
                Principal.Show()
                Principal.mnuFiOuvrir.PerformClick()
                Principal.btnValider.PerformClick()
+           End Sub)
+        Ui(Sub()
                Dim enfants As Form() = Principal.MdiChildren
                Principal.mnuFeCascade.PerformClick()
                Assert.True(enfants(1).Left > enfants(0).Left And enfants(1).Top > enfants(0).Top)
