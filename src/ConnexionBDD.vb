@@ -119,7 +119,7 @@ Module ConnexionBDD
             Case "TEXTE" : TYPE_SQL = "TEXT"
             Case "DOUBLE" : TYPE_SQL = "DOUBLE"
             Case "DATE" : TYPE_SQL = "DATETIME"
-            Case "MEMO" : TYPE_SQL = "MEMO"
+            Case "MEMO" : TYPE_SQL = "TEXT" ' A type named MEMO has NUMERIC affinity in SQLite, which stores "007" as 7.
             Case "BOOLEAN" : TYPE_SQL = "BOOLEAN NOT NULL DEFAULT 0"
             Case Else : Throw New ArgumentException("Type de colonne inconnu : " & _TYPE)
         End Select

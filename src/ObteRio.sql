@@ -1,5 +1,6 @@
 -- Schema of the empty database that ships beside ObteRio.exe (SQLite, standing in for Access).
--- The build makes ObteRio.db from it.
+-- The build makes ObteRio.db from it. Memo columns are TEXT: a type named MEMO would have NUMERIC
+-- affinity, which stores "007" as 7.
 
 CREATE TABLE [_001_SOCIETES] (
     [STE_ID] TEXT NOT NULL,
@@ -8,7 +9,7 @@ CREATE TABLE [_001_SOCIETES] (
     [STE_MAT_CLEF] TEXT,
     [STE_CODE_EXPLOITATION] TEXT,
     [STE_ACTIVITE] TEXT,
-    [STE_ADRESSE] MEMO,
+    [STE_ADRESSE] TEXT,
     [STE_LOGO] IMAGE,
     [STE_MF_IDENT] TEXT,
     [STE_MF_CLEF] TEXT,
@@ -81,7 +82,7 @@ CREATE TABLE [_004_TRIMESTRES] (
     [TRM_PAIEMENT_MANDAT_NUM] TEXT,
     [TRM_FAIT_A] TEXT,
     [TRM_FAIT_LE] DATETIME,
-    [TRM_OBSERVATIONS] MEMO,
+    [TRM_OBSERVATIONS] TEXT,
     PRIMARY KEY ([TRM_DOSSIER], [TRM_EXERCICE], [TRM_ANNEXE], [TRM_TRIMESTRE])
 );
 
