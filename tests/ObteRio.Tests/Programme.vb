@@ -25,19 +25,18 @@ Public Module Programme
             End If
         End SyncLock
         Dim erreur As Exception = Nothing
-        Using fini As New ManualResetEventSlim
-            Travaux.Add(Sub()
-                            Try
-                                travail()
-                                Application.DoEvents()
-                            Catch ex As Exception
-                                erreur = ex
-                            Finally
-                                fini.Set()
-                            End Try
-                        End Sub)
-            fini.Wait()
-        End Using
+        Dim fini As New ManualResetEventSlim
+        Travaux.Add(Sub()
+                        Try
+                            travail()
+                            Application.DoEvents()
+                        Catch ex As Exception
+                            erreur = ex
+                        Finally
+                            fini.Set()
+                        End Try
+                    End Sub)
+        If Not fini.Wait(TimeSpan.FromMinutes(2)) Then Throw New TimeoutException("The UI thread is still busy, e.g. with a dialog nobody answers.")
         If erreur IsNot Nothing Then Throw New TargetInvocationException(erreur.Message, erreur)
     End Sub
 
