@@ -109,6 +109,8 @@ Partial Public Class frmImportExcel
             ' The grid must stay editable and multi-select so pasted cells can be selected and
             ' changed.
             dtgvImportFromExcel.ReadOnly = False
+            ' Mono copies the hidden row headers as an empty first cell (.NET leaves them out): none are copied.
+            dtgvImportFromExcel.ClipboardCopyMode = DataGridViewClipboardCopyMode.EnableWithoutHeaderText
 			MSF_BUTT_DEFAULT(btnAnnuler)
             MSF_BUTT_DEFAULT(btnFormatDonnées)
             MSF_BUTT_DEFAULT(btnAuditerLIgnes)

@@ -1448,7 +1448,7 @@ Partial Public Class frmImportExcel
                                 ' stops the row as an error.
                                 If dtgvImportFromExcel.Item(Column, Row).Value = "" Then
                                     Erreur_de_validation = True
-                                    dtgvImportFromExcel.Item(dtgvImportFromExcel.ColumnCount - 1, Row).Value = "Le champs 'Raison Sociale' ne doit pas être vide."
+                                    dtgvImportFromExcel.Item(dtgvImportFromExcel.ColumnCount - 1, Row).Value = "Le champs 'Nom & Prénom' ne doit pas être vide."
                                     Exit For
                                 End If
 
@@ -1469,7 +1469,7 @@ Partial Public Class frmImportExcel
                                     End If
                                 Catch ex As Exception
                                     Erreur_de_validation = True
-                                    dtgvImportFromExcel.Item(dtgvImportFromExcel.ColumnCount - 1, Row).Value = "Le champs 'Numéro Identifiant' doit respecter la structure d'un M.F ou d'une CIN."
+                                    dtgvImportFromExcel.Item(dtgvImportFromExcel.ColumnCount - 1, Row).Value = "Le champs 'C.I.N' doit respecter la structure d'une CIN."
                                     Exit For
                                 End Try
 
