@@ -53,9 +53,8 @@ Public Module Programme
         For Each boite As Form In Application.OpenForms.Cast(Of Form).ToList()
             If boite.GetType().Name <> "MessageBoxForm" OrElse Not boite.Visible Then Continue For
             Messages.Add(CStr(boite.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(boite)))
-            Dim boutons = CType(boite.GetType().GetField("buttons", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(boite), Button())
-            Dim resultats = boutons.Where(Function(b) b IsNot Nothing).Select(Function(b) b.DialogResult).ToList()
-            Dim reponse As DialogResult = If(resultats.Contains(DialogResult.Yes), DialogResult.Yes, DialogResult.OK)
+            Dim boutons = CType(boite.GetType().GetField("msgbox_buttons", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(boite), MessageBoxButtons)
+            Dim reponse As DialogResult = If(boutons = MessageBoxButtons.YesNo Or boutons = MessageBoxButtons.YesNoCancel, DialogResult.Yes, DialogResult.OK)
             If Reponses.Count > 0 Then reponse = Reponses.Dequeue()
             boite.DialogResult = reponse
         Next
