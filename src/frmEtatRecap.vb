@@ -8,6 +8,12 @@ Public Class frmEtatRecap
     Public TRIMESTRE As String
     Public REGIME As String
 
+    Public Sub New()
+        InitializeComponent()
+        ' Mono: when Load sets MdiParent while Show makes the handle, a stray window stays and its repaint after Close ends the program; the handle is made first.
+        CreateHandle()
+    End Sub
+
     Private Sub frmEtatRecap_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Mono raises Load again when MdiParent is set during Load (.NET does not): that second run is skipped.
         If Me.MdiParent IsNot Nothing Then Exit Sub

@@ -113,6 +113,8 @@ Partial Public Class frmRecapTrimestre
     <System.Diagnostics.DebuggerNonUserCode()> _
     Public Sub New()
         InitializeComponent()
+        ' Mono: when Load sets MdiParent while Show makes the handle, a stray window stays and its repaint after Close ends the program; the handle is made first.
+        CreateHandle()
     End Sub
 
     'Form remplace la méthode Dispose pour nettoyer la liste des composants.
