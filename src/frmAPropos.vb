@@ -27,6 +27,12 @@ Public Class frmAPropos
 
     End Sub
 
+    Public Sub New()
+        InitializeComponent()
+        ' Mono: when Load sets MdiParent while Show makes the handle, a stray window stays and its repaint after Close ends the program; the handle is made first.
+        CreateHandle()
+    End Sub
+
     Private Sub frmAPropos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Mono raises Load again when MdiParent is set during Load (.NET does not): that second run is skipped.
         If Me.MdiParent IsNot Nothing Then Exit Sub
@@ -37,12 +43,10 @@ Public Class frmAPropos
         For Each FRM In Me.MdiChildren
             FRM.Close()
         Next
-        ' Mono keeps a stale window, which fails once the form is closed, for a form made an MDI child while it is shown (.NET does not): it becomes one right after.
-        Me.BeginInvoke(New MethodInvoker(Sub()
-                                             Me.MdiParent = frmPrincipal
-                                             Me.Top = 0
-                                             Me.Left = 0
-                                         End Sub))
+        Me.MdiParent = frmPrincipal
+
+        Me.Top = 0
+        Me.Left = 0
         Me.AcceptButton = btnValider
         Me.CancelButton = btnAnnuler
 

@@ -18,16 +18,19 @@ Public Class frmDeclare
 
 
 #Region "FORMULAIRE CHARGEMENT"
+    Public Sub New()
+        InitializeComponent()
+        ' Mono: when Load sets MdiParent while Show makes the handle, a stray window stays and its repaint after Close ends the program; the handle is made first.
+        CreateHandle()
+    End Sub
+
     Private Sub frmDeclare_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Mono raises Load again when MdiParent is set during Load (.NET does not): that second run is skipped.
         If Me.MdiParent IsNot Nothing Then Exit Sub
 
         ' Propriétés du formulaire
-        ' Mono keeps a stale window, which fails once the form is closed, for a form made an MDI child while it is shown (.NET does not): it becomes one right after.
-        Me.BeginInvoke(New MethodInvoker(Sub()
-                                             Me.MdiParent = frmPrincipal
-                                             Me.CenterToParent()
-                                         End Sub))
+        Me.MdiParent = frmPrincipal
+        Me.CenterToParent()
         ' Enter triggers Valider even from the multiline boxes, since they do not accept Return.
         Me.AcceptButton = Me.btnValider
         Me.CancelButton = Me.btnAnnuler

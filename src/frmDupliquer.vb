@@ -29,17 +29,21 @@ Public Class frmDupliquer
     Dim SQL_EXERCICES As String
     Dim SQL_DETAILS_TRIMESTRES_DEST As String
 
+    Public Sub New()
+        InitializeComponent()
+        ' Mono: when Load sets MdiParent while Show makes the handle, a stray window stays and its repaint after Close ends the program; the handle is made first.
+        CreateHandle()
+    End Sub
+
     Private Sub frmDupliquer_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Mono raises Load again when MdiParent is set during Load (.NET does not): that second run is skipped.
         If Me.MdiParent IsNot Nothing Then Exit Sub
-        ' Mono keeps a stale window, which fails once the form is closed, for a form made an MDI child while it is shown (.NET does not): it becomes one right after.
-        Me.BeginInvoke(New MethodInvoker(Sub()
-                                             Me.MdiParent = frmPrincipal
-                                             Me.CenterToParent()
-                                         End Sub))
+        Me.MdiParent = frmPrincipal
         Me.AcceptButton = btnValider
         Me.CancelButton = btnAnnuler
 
+        'Centrer la fenetre par rapport au parent
+        Me.CenterToParent()
 
         Try
             cmbTrimestreSource.SelectedIndex = 0

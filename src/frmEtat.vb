@@ -45,11 +45,8 @@ Public Class frmEtat
 
         ' Any error here is ignored and the form opens with its default size.
         Try
-            ' Mono keeps a stale window, which fails once the form is closed, for a form made an MDI child while it is shown (.NET does not): it becomes one right after.
-            Me.BeginInvoke(New MethodInvoker(Sub()
-                                                 Me.MdiParent = frmPrincipal
-                                                 Me.Dock = DockStyle.Fill
-                                             End Sub))
+            Me.MdiParent = frmPrincipal
+            Me.Dock = DockStyle.Fill
         Catch
 
         End Try

@@ -30,11 +30,8 @@ Public Class frmEtatRecap
 
         ' Any failure here is ignored and the form stays a standalone window.
         Try
-            ' Mono keeps a stale window, which fails once the form is closed, for a form made an MDI child while it is shown (.NET does not): it becomes one right after.
-            Me.BeginInvoke(New MethodInvoker(Sub()
-                                                 Me.MdiParent = frmPrincipal
-                                                 Me.Dock = DockStyle.Fill
-                                             End Sub))
+            Me.MdiParent = frmPrincipal
+            Me.Dock = DockStyle.Fill
         Catch ex As Exception
         End Try
     End Sub

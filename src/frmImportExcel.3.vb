@@ -7,11 +7,8 @@ Partial Public Class frmImportExcel
         Try
 
 
-            ' Mono keeps a stale window, which fails once the form is closed, for a form made an MDI child while it is shown (.NET does not): it becomes one right after.
-            Me.BeginInvoke(New MethodInvoker(Sub()
-                                                 MdiParent = frmPrincipal
-                                                 Top = 0
-                                             End Sub))
+            MdiParent = frmPrincipal
+            Top = 0
             ' The import button starts disabled whatever the annex.
             btnImporterDonnées.Enabled = False
 

@@ -71,6 +71,8 @@ Partial Public Class frmImportExcel
     <System.Diagnostics.DebuggerNonUserCode()> _
     Public Sub New()
         InitializeComponent()
+        ' Mono: when Load sets MdiParent while Show makes the handle, a stray window stays and its repaint after Close ends the program; the handle is made first.
+        CreateHandle()
     End Sub
 
     'Form overrides dispose to clean up the component list.

@@ -8,16 +8,19 @@ Public Class frmListeRechercheBénéficiaire
     Public DTS07 As DataSet
     Public FORM_BENEF As String
 
+    Public Sub New()
+        InitializeComponent()
+        ' Mono: when Load sets MdiParent while Show makes the handle, a stray window stays and its repaint after Close ends the program; the handle is made first.
+        CreateHandle()
+    End Sub
+
     Private Sub frmListeRechercheBénéficiaire_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Mono raises Load again when MdiParent is set during Load (.NET does not): that second run is skipped.
         If Me.MdiParent IsNot Nothing Then Exit Sub
 
         ' The MDI parent is set before CenterToParent so the form centres on the main window.
-        ' Mono keeps a stale window, which fails once the form is closed, for a form made an MDI child while it is shown (.NET does not): it becomes one right after.
-        Me.BeginInvoke(New MethodInvoker(Sub()
-                                             MdiParent = frmPrincipal
-                                             Me.CenterToParent()
-                                         End Sub))
+        MdiParent = frmPrincipal
+        Me.CenterToParent()
         Me.AcceptButton = btnValider
         Me.CancelButton = btnAnnuler
         Me.Width = 700

@@ -4,15 +4,18 @@ Public Class frmMAJ_BDD
         Me.Close()
     End Sub
 
+    Public Sub New()
+        InitializeComponent()
+        ' Mono: when Load sets MdiParent while Show makes the handle, a stray window stays and its repaint after Close ends the program; the handle is made first.
+        CreateHandle()
+    End Sub
+
     Private Sub frmMAJ_BDD_Load(sender As Object, e As EventArgs) Handles Me.Load
         ' Mono raises Load again when MdiParent is set during Load (.NET does not): that second run is skipped.
         If Me.MdiParent IsNot Nothing Then Exit Sub
         ' The parent has to be set before CenterToParent, which centers the window on it.
-        ' Mono keeps a stale window, which fails once the form is closed, for a form made an MDI child while it is shown (.NET does not): it becomes one right after.
-        Me.BeginInvoke(New MethodInvoker(Sub()
-                                             Me.MdiParent = frmPrincipal
-                                             Me.CenterToParent()
-                                         End Sub))
+        Me.MdiParent = frmPrincipal
+        Me.CenterToParent()
         ' Enter closes the window, skipping the wait.
         Me.AcceptButton = btnPasser
 

@@ -4,13 +4,16 @@ Public Class frmRéférencement
     Dim TYPE As String
     Dim CODE As Double
 
+    Public Sub New()
+        InitializeComponent()
+        ' Mono: when Load sets MdiParent while Show makes the handle, a stray window stays and its repaint after Close ends the program; the handle is made first.
+        CreateHandle()
+    End Sub
+
     Private Sub frmRéférencement_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Mono raises Load again when MdiParent is set during Load (.NET does not): that second run is skipped.
         If Me.MdiParent IsNot Nothing Then Exit Sub
-        ' Mono keeps a stale window, which fails once the form is closed, for a form made an MDI child while it is shown (.NET does not): it becomes one right after.
-        Me.BeginInvoke(New MethodInvoker(Sub()
-                                             Me.MdiParent = frmPrincipal
-                                         End Sub))
+        Me.MdiParent = frmPrincipal
         Me.CancelButton = btnAnnuler
         Me.AcceptButton = btnValider
         btnValider.Enabled = False

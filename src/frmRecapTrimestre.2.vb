@@ -7,12 +7,9 @@ Partial Public Class frmRecapTrimestre
         Me.Text = "Préparation Récap. RALRENIA du Trimestre " & My.Settings.lblExercice_En_Cours & "-" & TRIMESTRE
         ' Becoming an MDI child makes Top and Left below relative to the main window's client
         ' area, so the form opens at its top-left corner.
-        ' Mono keeps a stale window, which fails once the form is closed, for a form made an MDI child while it is shown (.NET does not): it becomes one right after.
-        Me.BeginInvoke(New MethodInvoker(Sub()
-                                             Me.MdiParent = frmPrincipal
-                                             Me.Top = 0
-                                             Me.Left = 0
-                                         End Sub))
+        Me.MdiParent = frmPrincipal
+        Me.Top = 0
+        Me.Left = 0
 
 
         'Remplir la combobox des régimes

@@ -21,22 +21,25 @@ Public Class frmSaisieTrimestre
     Private Sub frmSaisieTrimestre_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         FERMER_TRIMESTRE_1()
     End Sub
+    Public Sub New()
+        InitializeComponent()
+        ' Mono: when Load sets MdiParent while Show makes the handle, a stray window stays and its repaint after Close ends the program; the handle is made first.
+        CreateHandle()
+    End Sub
+
     Private Sub frmSaisieTrimestre_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Mono raises Load again when MdiParent is set during Load (.NET does not): that second run is skipped.
         If Me.MdiParent IsNot Nothing Then Exit Sub
         '====================================================================================================================================================
         'Initialisation des propriétés de la form
         '====================================================================================================================================================
-        ' Mono keeps a stale window, which fails once the form is closed, for a form made an MDI child while it is shown (.NET does not): it becomes one right after.
-        Me.BeginInvoke(New MethodInvoker(Sub()
-                                             Me.MdiParent = frmPrincipal
-                                             Me.Top = 0
-                                             Me.Left = 0
-                                         End Sub))
+        Me.MdiParent = frmPrincipal
         ' Enter runs Ajouter or Modifier. Escape runs Annuler, which quits or cancels depending on
         ' its caption.
         Me.AcceptButton = btnValider
         Me.CancelButton = btnAnnuler
+        Me.Top = 0
+        Me.Left = 0
         '====================================================================================================================================================
         'Redéfinition du Nom de la table du trimestre
         '====================================================================================================================================================

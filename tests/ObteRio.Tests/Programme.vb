@@ -41,6 +41,9 @@ Public Module Programme
     End Sub
 
     Private Sub Boucle()
+        ' The tests run in the runner's own domain (Mono can hang unloading a test domain), where the
+        ' runner is the entry assembly: My.Application.Info describes the program, as when it runs.
+        GetType(ApplicationServices.ApplicationBase).GetField("m_AssemblyInfo", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(ObteRio.My.MyProject.Application, New ApplicationServices.AssemblyInfo(GetType(ObteRio.frmPrincipal).Assembly))
         Dim minuterie As New System.Windows.Forms.Timer With {.Interval = 50}
         AddHandler minuterie.Tick, AddressOf RepondreAuxBoites
         minuterie.Start()
@@ -65,7 +68,7 @@ Public Module Programme
         Dim dossier As String = IO.Path.Combine(IO.Path.GetTempPath(), "ObteRio-" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(dossier)
         Dim chemin As String = IO.Path.Combine(dossier, "ObteRio.db")
-        IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ObteRio.db"), chemin)
+        IO.File.Copy(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(Programme).Assembly.Location), "ObteRio.db"), chemin)
         Return chemin
     End Function
 
