@@ -55,8 +55,9 @@ Public Module Programme
             If boite.GetType().Name <> "MessageBoxForm" OrElse Not boite.Visible Then Continue For
             Messages.Add(CStr(boite.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(boite)))
             Dim boutons = CType(boite.GetType().GetField("buttons", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(boite), Button())
-            Dim resultats = boutons.Where(Function(b) b IsNot Nothing).Select(Function(b) b.DialogResult).ToList()
-            Dim reponse As DialogResult = If(resultats.Contains(DialogResult.Yes), DialogResult.Yes, DialogResult.OK)
+            ' Mono's message box buttons keep DialogResult None: their text tells them apart.
+            Dim resultats = boutons.Where(Function(b) b IsNot Nothing).Select(Function(b) b.Text).ToList()
+            Dim reponse As DialogResult = If(resultats.Contains("Yes"), DialogResult.Yes, DialogResult.OK)
             If Reponses.Count > 0 Then reponse = Reponses.Dequeue()
             boite.DialogResult = reponse
         Next
