@@ -27,6 +27,11 @@ Public Class frmAPropos
 
     End Sub
 
+    ' Mono leaves a second window to a form whose MdiParent is set in Load: once closed, its late messages must not recreate the handle.
+    Protected Overrides Sub WndProc(ByRef m As Message)
+        If Me.IsDisposed Then DefWndProc(m) Else MyBase.WndProc(m)
+    End Sub
+
     Private Sub frmAPropos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Mono raises Load again when MdiParent is set during Load (.NET does not): that second run is skipped.
         If Me.MdiParent IsNot Nothing Then Exit Sub
@@ -34,7 +39,7 @@ Public Class frmAPropos
 
         ' Other MDI children are closed before this form joins frmPrincipal, so only one form is
         ' open at a time.
-        For Each FRM In Me.MdiChildren
+        For Each FRM In frmPrincipal.MdiChildren
             FRM.Close()
         Next
         Me.MdiParent = frmPrincipal
@@ -468,7 +473,7 @@ Public Class frmAPropos
     Private Sub txtMatriculeRALRENIA_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMatriculeRALRENIA.TextChanged
 
         Dim TxtVal As String
-        TxtVal = Strings.Left("00000000" & txtMatriculeRALRENIA.Text, 8) & Strings.Left("00" & txtClef.Text, 2)
+        TxtVal = Strings.Right("00000000" & txtMatriculeRALRENIA.Text, 8) & Strings.Right("00" & txtClef.Text, 2)
         Dim Test As Double = 0
         If Double.TryParse(TxtVal, Test) Then
             MATRICULE_VALIDE = True
@@ -488,7 +493,7 @@ Public Class frmAPropos
     ''' </summary>
     Private Sub txtClef_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtClef.TextChanged
         Dim TxtVal As String
-        TxtVal = Strings.Left("00000000" & txtMatriculeRALRENIA.Text, 8) & Strings.Left("00" & txtClef.Text, 2)
+        TxtVal = Strings.Right("00000000" & txtMatriculeRALRENIA.Text, 8) & Strings.Right("00" & txtClef.Text, 2)
         Dim Test As Double = 0
         If Double.TryParse(TxtVal, Test) Then
             MATRICULE_VALIDE = True
@@ -513,7 +518,7 @@ Public Class frmAPropos
 
     End Sub
 
-    Private Sub cmbCodeTVA_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbCodeTVA.SelectedIndexChanged
+    Private Sub cmbCodeTVA_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbCodeTVA.SelectedIndexChanged, cmbCodeCatégorie.SelectedIndexChanged
         MATRICULE_VALIDE = TestMatriculeFiscal.TEST_STRUCTURE_MF_COMPLETE("1", txtMF.Text & cmbMatricule.Text & cmbCodeTVA.Text & cmbCodeCatégorie.Text & txtEtabSecondaire.Text)
         picBénéficiaireError.Visible = Not (MATRICULE_VALIDE)
         picBénéficiairesGood.Visible = MATRICULE_VALIDE

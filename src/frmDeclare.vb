@@ -18,6 +18,11 @@ Public Class frmDeclare
 
 
 #Region "FORMULAIRE CHARGEMENT"
+    ' Mono leaves a second window to a form whose MdiParent is set in Load: once closed, its late messages must not recreate the handle.
+    Protected Overrides Sub WndProc(ByRef m As Message)
+        If Me.IsDisposed Then DefWndProc(m) Else MyBase.WndProc(m)
+    End Sub
+
     Private Sub frmDeclare_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Mono raises Load again when MdiParent is set during Load (.NET does not): that second run is skipped.
         If Me.MdiParent IsNot Nothing Then Exit Sub
