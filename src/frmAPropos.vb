@@ -40,7 +40,7 @@ Public Class frmAPropos
 
         ' Other MDI children are closed before this form joins frmPrincipal, so only one form is
         ' open at a time.
-        For Each FRM In Me.MdiChildren
+        For Each FRM In frmPrincipal.MdiChildren
             FRM.Close()
         Next
         Me.MdiParent = frmPrincipal
@@ -474,7 +474,7 @@ Public Class frmAPropos
     Private Sub txtMatriculeRALRENIA_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMatriculeRALRENIA.TextChanged
 
         Dim TxtVal As String
-        TxtVal = Strings.Left("00000000" & txtMatriculeRALRENIA.Text, 8) & Strings.Left("00" & txtClef.Text, 2)
+        TxtVal = Strings.Right("00000000" & txtMatriculeRALRENIA.Text, 8) & Strings.Right("00" & txtClef.Text, 2)
         Dim Test As Double = 0
         If Double.TryParse(TxtVal, Test) Then
             MATRICULE_VALIDE = True
@@ -494,7 +494,7 @@ Public Class frmAPropos
     ''' </summary>
     Private Sub txtClef_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtClef.TextChanged
         Dim TxtVal As String
-        TxtVal = Strings.Left("00000000" & txtMatriculeRALRENIA.Text, 8) & Strings.Left("00" & txtClef.Text, 2)
+        TxtVal = Strings.Right("00000000" & txtMatriculeRALRENIA.Text, 8) & Strings.Right("00" & txtClef.Text, 2)
         Dim Test As Double = 0
         If Double.TryParse(TxtVal, Test) Then
             MATRICULE_VALIDE = True
@@ -519,7 +519,7 @@ Public Class frmAPropos
 
     End Sub
 
-    Private Sub cmbCodeTVA_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbCodeTVA.SelectedIndexChanged
+    Private Sub cmbCodeTVA_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbCodeTVA.SelectedIndexChanged, cmbCodeCatégorie.SelectedIndexChanged
         MATRICULE_VALIDE = TestMatriculeFiscal.TEST_STRUCTURE_MF_COMPLETE("1", txtMF.Text & cmbMatricule.Text & cmbCodeTVA.Text & cmbCodeCatégorie.Text & txtEtabSecondaire.Text)
         picBénéficiaireError.Visible = Not (MATRICULE_VALIDE)
         picBénéficiairesGood.Visible = MATRICULE_VALIDE
