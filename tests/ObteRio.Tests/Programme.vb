@@ -71,6 +71,49 @@ Public Module Programme
         Return chemin
     End Function
 
+    ''' <summary>Lets the UI thread run until the condition holds, for ten seconds at most.</summary>
+    Public Sub Attendre(ByVal condition As Func(Of Boolean))
+        Dim fin As Date = Now.AddSeconds(10)
+        Do Until condition() OrElse Now > fin
+            Ui(Sub() Thread.Sleep(20))
+        Loop
+    End Sub
+
+    ''' <summary>
+    ''' A web server on this machine that serves one file, made the program's update server until
+    ''' it is disposed.
+    ''' </summary>
+    Public Function ServeurMAJ(ByVal nom As String, ByVal contenu As String) As IDisposable
+        Dim sonde As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        sonde.Start()
+        Dim adresse As String = "http://127.0.0.1:" & CType(sonde.LocalEndpoint, Net.IPEndPoint).Port & "/"
+        sonde.Stop()
+        Dim serveur As New Net.HttpListener
+        serveur.Prefixes.Add(adresse)
+        serveur.Start()
+        Dim octets As Byte() = Text.Encoding.UTF8.GetBytes(contenu)
+        Dim fil As New Thread(Sub()
+                                  Try
+                                      Do
+                                          Dim echange As Net.HttpListenerContext = serveur.GetContext()
+                                          If echange.Request.Url.AbsolutePath = "/" & nom Then
+                                              echange.Response.ContentLength64 = octets.Length
+                                              echange.Response.OutputStream.Write(octets, 0, octets.Length)
+                                          Else
+                                              echange.Response.StatusCode = 404
+                                          End If
+                                          echange.Response.Close()
+                                      Loop
+                                  Catch ex As Exception
+                                      ' The server was stopped.
+                                  End Try
+                              End Sub) With {.IsBackground = True}
+        fil.Start()
+        ' The setting is application-scoped: its property is read-only, the indexer is not.
+        ObteRio.My.Settings("UrlServeurMAJ") = adresse
+        Return serveur
+    End Function
+
     ''' <summary>Calls a control's protected On... method, as the user's action raises it.</summary>
     Public Sub Declencher(ByVal cible As Object, ByVal methode As String, ByVal args As EventArgs)
         cible.GetType().GetMethod(methode, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {args.GetType()}, Nothing).Invoke(cible, {args})
