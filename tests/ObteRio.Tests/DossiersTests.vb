@@ -23,13 +23,7 @@ Public Class DossiersTests
         End Using
         Sql(Base, "INSERT INTO _001_SOCIETES VALUES (@0, @1, @2, @3, @4, @5, @6, @7, @8, @9, @10, @11, @12)", "D01", "SOCIETE UN", "12345678", "12", "0001", "COMMERCE", "TUNIS", logo.ToArray(), "1234567", "A", "P", "M", "000")
         Sql(Base, "INSERT INTO _002_EXERCICES (EXE_DOSSIER, EXE_EXERCICE) VALUES (@0, @1)", "D01", "2024")
-        Ui(Sub()
-               Principal.Show()
-               Principal.mnuFiOuvrir.PerformClick()
-               Dim grille As DataGridView = Principal.dtgvBénéficiaires
-               grille.CurrentCell = grille(0, 0)
-               Declencher(grille, "OnCellDoubleClick", New DataGridViewCellEventArgs(0, 0))
-           End Sub)
+        Ouvrir()
     End Sub
 
     ''' <summary>Fills Nouvelle Société with a valid dossier, the category chosen last.</summary>

@@ -3,21 +3,6 @@ Imports ObteRio
 Public Class FenetrePrincipaleTests
     Inherits TestFenetres
 
-    Private Sub UnDossier(ByVal ParamArray exercices() As String)
-        Sql(Base, "INSERT INTO _001_SOCIETES (STE_ID, STE_RAISON, STE_MAT_MATRICULE) VALUES (@0, @1, @2)", "D01", "SOCIETE UN", "1234567")
-        For Each exercice As String In exercices
-            Sql(Base, "INSERT INTO _002_EXERCICES (EXE_DOSSIER, EXE_EXERCICE) VALUES (@0, @1)", "D01", exercice)
-        Next
-    End Sub
-
-    ''' <summary>Fichier > Ouvrir, then a double-click on the chooser's first row.</summary>
-    Private Sub Ouvrir()
-        Principal.mnuFiOuvrir.PerformClick()
-        Dim grille As DataGridView = Principal.dtgvBénéficiaires
-        grille.CurrentCell = grille(0, 0)
-        Declencher(grille, "OnCellDoubleClick", New DataGridViewCellEventArgs(0, 0))
-    End Sub
-
     <Fact>
     Public Sub LeDemarragePlaceLaBaseEtMontreLaLicence()
         Dim attendu As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "Quanelor Consult", "ObteRio", "ObteRio.db")
@@ -35,9 +20,8 @@ Public Class FenetrePrincipaleTests
     <Fact>
     Public Sub OuvrirUnDossier()
         UnDossier("2023", "2024")
+        Ouvrir()
         Ui(Sub()
-               Principal.Show()
-               Ouvrir()
                Assert.Equal("ObteRio - D01 - SOCIETE UN - 2024", Principal.Text)
                Assert.True(Principal.mnuTraitements.Enabled And Principal.mnuRestitutions.Enabled And Principal.mnuFiFermer.Enabled And Principal.ToolStripVert.Enabled)
                Assert.Equal({"2023", "2024"}, {Principal.menuFeExercice01.Text, Principal.menuFeExercice02.Text})
@@ -56,9 +40,8 @@ Public Class FenetrePrincipaleTests
             Sql(Base, "ALTER TABLE _001_SOCIETES DROP COLUMN " & colonne)
         Next
         UnDossier("2024")
+        Ouvrir()
         Ui(Sub()
-               Principal.Show()
-               Ouvrir()
                Assert.Equal(0, ConnexionBDD.DTS(Base, "_004_TRIMESTRES").Tables(0).Rows.Count)
                Assert.True(ConnexionBDD.DTS(Base, "_001_SOCIETES").Tables(0).Columns.Contains("STE_MF_ETAB"))
                Assert.True(ConnexionBDD.DTS(Base, "_VERSIONS", "VERSION", "=", "2_900").Tables(0).Rows(0)("VALIDEE"))
@@ -69,11 +52,8 @@ Public Class FenetrePrincipaleTests
     <Fact>
     Public Sub FermerLeDossierFermeSesFenetresEtSesMenus()
         UnDossier("2024")
-        Ui(Sub()
-               Principal.Show()
-               Ouvrir()
-               Principal.mnuTrAnnexe1.PerformClick()
-           End Sub)
+        Ouvrir()
+        Ui(Sub() Principal.mnuTrAnnexe1.PerformClick())
         Ui(Sub()
                Principal.mnuFiFermer.PerformClick()
                Assert.Empty(Principal.MdiChildren)
@@ -86,9 +66,8 @@ Public Class FenetrePrincipaleTests
     <Fact>
     Public Sub ChangerDExerciceFermeLesFenetres()
         UnDossier("2023", "2024")
+        Ouvrir()
         Ui(Sub()
-               Principal.Show()
-               Ouvrir()
                Principal.mnuInGestionDesRégimesDePaie.PerformClick()
                Principal.menuFeExercice01.PerformClick()
                Assert.Equal("2023", ObteRio.My.Settings.lblExercice_En_Cours)

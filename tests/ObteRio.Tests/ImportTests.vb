@@ -13,15 +13,9 @@ Public Class ImportTests
 
     ''' <summary>Dossier D01, exercise 2024: Saisie Trimestre 1, then its button "Importer les données".</summary>
     Private Sub OuvrirLImport()
-        Sql(Base, "INSERT INTO _001_SOCIETES (STE_ID, STE_RAISON, STE_MAT_MATRICULE) VALUES (@0, @1, @2)", "D01", "SOCIETE UN", "1234567")
-        Sql(Base, "INSERT INTO _002_EXERCICES (EXE_DOSSIER, EXE_EXERCICE) VALUES (@0, @1)", "D01", "2024")
-        Ui(Sub()
-               Principal.Show()
-               Principal.mnuFiOuvrir.PerformClick()
-               Principal.dtgvBénéficiaires.CurrentCell = Principal.dtgvBénéficiaires(0, 0)
-               Declencher(Principal.dtgvBénéficiaires, "OnCellDoubleClick", New DataGridViewCellEventArgs(0, 0))
-               Principal.mnuTrAnnexe1.PerformClick()
-           End Sub)
+        UnDossier("2024")
+        Ouvrir()
+        Ui(Sub() Principal.mnuTrAnnexe1.PerformClick())
         Ui(Sub() ObteRio.My.MyProject.Forms.frmSaisieTrimestre.btnImportDonnées.PerformClick())
     End Sub
 

@@ -83,6 +83,14 @@ Public Module Programme
         End Using
     End Sub
 
+    ''' <summary>Lets the UI thread run until the condition holds, for ten seconds at most.</summary>
+    Public Sub Attendre(ByVal condition As Func(Of Boolean))
+        Dim fin As Date = Now.AddSeconds(10)
+        Do Until condition() OrElse Now > fin
+            Ui(Sub() Thread.Sleep(20))
+        Loop
+    End Sub
+
     ''' <summary>Calls a control's protected On... method, as the user's action raises it.</summary>
     Public Sub Declencher(ByVal cible As Object, ByVal methode As String, ByVal args As EventArgs)
         cible.GetType().GetMethod(methode, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {args.GetType()}, Nothing).Invoke(cible, {args})
@@ -108,6 +116,24 @@ Public MustInherit Class TestFenetres
                ' closed port of this machine unless a test serves it.
                ObteRio.Clefs_Registres.ENREGISTRER_PATH_REGISTRE(Base)
                ObteRio.My.Settings("UrlServeurMAJ") = "http://127.0.0.1:1/"
+           End Sub)
+    End Sub
+
+    '''<summary>Dossier D01 "SOCIETE UN" with the given exercises.</summary>
+    Protected Sub UnDossier(ByVal ParamArray exercices() As String)
+        Sql(Base, "INSERT INTO _001_SOCIETES (STE_ID, STE_RAISON, STE_MAT_MATRICULE) VALUES (@0, @1, @2)", "D01", "SOCIETE UN", "1234567")
+        For Each exercice As String In exercices
+            Sql(Base, "INSERT INTO _002_EXERCICES (EXE_DOSSIER, EXE_EXERCICE) VALUES (@0, @1)", "D01", exercice)
+        Next
+    End Sub
+
+    '''<summary>The start, Fichier > Ouvrir, then a double-click on the chooser's first row.</summary>
+    Protected Sub Ouvrir()
+        Ui(Sub()
+               Principal.Show()
+               Principal.mnuFiOuvrir.PerformClick()
+               Principal.dtgvBénéficiaires.CurrentCell = Principal.dtgvBénéficiaires(0, 0)
+               Declencher(Principal.dtgvBénéficiaires, "OnCellDoubleClick", New DataGridViewCellEventArgs(0, 0))
            End Sub)
     End Sub
 

@@ -5,18 +5,12 @@ Public Class RecapTrimestreTests
 
     ''' <summary>Dossier D01 open on 2024, with the given (regime, quarter, total) lines numbered in order.</summary>
     Private Sub OuvrirAvecLignes(ByVal ParamArray lignes()() As Object)
-        Sql(Base, "INSERT INTO _001_SOCIETES (STE_ID, STE_RAISON, STE_MAT_MATRICULE) VALUES ('D01', 'SOCIETE UN', '1234567')")
-        Sql(Base, "INSERT INTO _002_EXERCICES (EXE_DOSSIER, EXE_EXERCICE) VALUES ('D01', '2024')")
+        UnDossier("2024")
         For i As Integer = 0 To lignes.Length - 1
             Sql(Base, "INSERT INTO _003_DETAILS_ANNEXES (DET_DOSSIER, DET_EXERCICE, DET_ANNEXE, DET_TRIMESTRE, DET_NUM_ORDRE, DET_NOM_PRENOM, DET_SAL_TOTAL) VALUES ('D01', '2024', @0, @1, @2, @3, @4)",
                 lignes(i)(0), lignes(i)(1), Right("00000" & (i + 1), 6), "SALARIE " & (i + 1), lignes(i)(2))
         Next
-        Ui(Sub()
-               Principal.Show()
-               Principal.mnuFiOuvrir.PerformClick()
-               Principal.dtgvBénéficiaires.CurrentCell = Principal.dtgvBénéficiaires(0, 0)
-               Declencher(Principal.dtgvBénéficiaires, "OnCellDoubleClick", New DataGridViewCellEventArgs(0, 0))
-           End Sub)
+        Ouvrir()
     End Sub
 
     Private Function GrilleDe(ByVal viewer As CrystalDecisions.Windows.Forms.CrystalReportViewer) As DataGridView
