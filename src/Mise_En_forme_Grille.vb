@@ -15,6 +15,12 @@ Module Mise_En_forme_Grille
             .AllowUserToDeleteRows = False
             .AllowUserToResizeRows = False
             .ReadOnly = True
+            ' Mono keeps rows 22 pixels high whatever the font and draws no text that does not fit
+            ' in them; .NET sizes them on the font.
+            .RowTemplate.Height = If(.DefaultCellStyle.Font, .Font).Height + 9
+            For Each LIGNE As DataGridViewRow In .Rows
+                LIGNE.Height = .RowTemplate.Height
+            Next
         End With
     End Sub
 

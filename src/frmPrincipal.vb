@@ -210,6 +210,8 @@ Partial Public Class frmPrincipal
         ' without it, the columns after the logo move back one.
         If Not dtgvBénéficiaires.Columns.Contains("STE_LOGO") Then
             dtgvBénéficiaires.Columns.Insert(7, New DataGridViewImageColumn With {.Name = "STE_LOGO", .DataPropertyName = "STE_LOGO"})
+            ' Nor does its image cell paint a dossier without logo (.NET shows it empty).
+            AddHandler dtgvBénéficiaires.CellFormatting, Sub(s, ev) If ev.ColumnIndex = 7 AndAlso IsDBNull(ev.Value) Then ev.Value = New Bitmap(1, 1)
         End If
         dtgvBénéficiaires.RowHeadersVisible = False
         dtgvBénéficiaires.AllowUserToAddRows = False
