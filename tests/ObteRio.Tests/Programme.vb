@@ -127,11 +127,13 @@ Public MustInherit Class TestFenetres
         Next
     End Sub
 
-    '''<summary>The start, Fichier > Ouvrir, then a double-click on the chooser's first row.</summary>
+    '''<summary>The start, Fichier > Ouvrir, then, the chooser shown, a double-click on its first row.</summary>
     Protected Sub Ouvrir()
         Ui(Sub()
                Principal.Show()
                Principal.mnuFiOuvrir.PerformClick()
+           End Sub)
+        Ui(Sub()
                Principal.dtgvBénéficiaires.CurrentCell = Principal.dtgvBénéficiaires(0, 0)
                Declencher(Principal.dtgvBénéficiaires, "OnCellDoubleClick", New DataGridViewCellEventArgs(0, 0))
            End Sub)
