@@ -29,6 +29,10 @@ Public Class frmDupliquer
     Dim SQL_EXERCICES As String
     Dim SQL_DETAILS_TRIMESTRES_DEST As String
 
+    ' Mono: a closed MDI child still gets its queued mouse and paint messages, which throw once it is disposed; they get the default handling.
+    Protected Overrides Sub WndProc(ByRef m As Message)
+        If IsDisposed Then DefWndProc(m) Else MyBase.WndProc(m)
+    End Sub
     Private Sub frmDupliquer_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Mono raises Load again when MdiParent is set during Load (.NET does not): that second run is skipped.
         If Me.MdiParent IsNot Nothing Then Exit Sub

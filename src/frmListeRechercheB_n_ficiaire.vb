@@ -151,7 +151,8 @@ Public Class frmListeRechercheBénéficiaire
 
 
         ' For any other FORM_BENEF value, the form closes without copying anything.
-        Me.Close()
+        ' Mono: DataGridView.OnDoubleClick reads the grid after its handler, so the window closes once the click is over.
+        Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
     End Sub
 
 

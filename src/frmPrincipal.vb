@@ -24,6 +24,11 @@ Partial Public Class frmPrincipal
             My.Settings.lblPathMDB = DOSSIER & "\ObteRio.db"
             ENREGISTRER_PATH_REGISTRE(My.Settings.lblPathMDB)
         End If
+        ' The import's spreadsheet template that ships beside the program goes to the Templates
+        ' folder, where the import window's Excel button opens it; one already there is kept.
+        Dim MODELES As String = System.Environment.GetFolderPath(System.Environment.SpecialFolder.ApplicationData) & "\Quanelor Consult\ObteRio\Templates"
+        My.Computer.FileSystem.CreateDirectory(MODELES)
+        PLACER_BDD_DANS_EMPLACEMENT_DEFAUT(My.Application.Info.DirectoryPath & "\Modèle de saisie RALRENIA.xlt", MODELES & "\Modèle de saisie RALRENIA.xlt")
 
         lblVersion.Text = "Version " & My.Application.Info.Version.ToString
         Select Case My.Settings.lblEMPType

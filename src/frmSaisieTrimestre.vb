@@ -18,6 +18,10 @@ Public Class frmSaisieTrimestre
     Dim DTR_REGIME As DataRow
     Public MATABLE As String
     Private TABLE_REGIME As String
+    ' Mono: a closed MDI child still gets its queued mouse and paint messages, which throw once it is disposed; they get the default handling.
+    Protected Overrides Sub WndProc(ByRef m As Message)
+        If IsDisposed Then DefWndProc(m) Else MyBase.WndProc(m)
+    End Sub
     Private Sub frmSaisieTrimestre_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         FERMER_TRIMESTRE_1()
     End Sub
@@ -364,7 +368,7 @@ Public Class frmSaisieTrimestre
                         sw.WriteLine(Chaine)
                     Next
                     sw.Close()
-                    MsgBox("Votre fichier " & NOM_FICHIER & " a été généré avec succès.", MsgBoxStyle.Information)
+                    MsgBox("Votre fichier " & SaveFileDialog1.FileName & " a été généré avec succès.", MsgBoxStyle.Information)
                     Try
                         '**************************************************************************************************************************************
                         'Incrémentation Obligatoire en cas de version d'EVALUATION
@@ -637,6 +641,7 @@ Public Class frmSaisieTrimestre
             btnAnnuler.Text = "&Quitter"
             txtNomPrenom.Text = ""
             txtMatRALRENIANum.Text = ""
+            txtMatRALRENIAClef.Text = ""
             txtCIN.Text = ""
             txtNumInterne.Text = ""
             txtBrut1.Text = "0"

@@ -14,6 +14,8 @@ Public Module Programme
     Public ReadOnly Messages As New List(Of String)
     ''' <summary>The answers to the next message boxes; Yes, else OK, when empty.</summary>
     Public ReadOnly Reponses As New Queue(Of DialogResult)
+    ''' <summary>The path that the next file dialog takes; it is cancelled when this is Nothing.</summary>
+    Public FichierChoisi As String
 
     ''' <summary>Runs the work on the UI thread and waits for it; its exception is thrown here.</summary>
     Public Sub Ui(ByVal travail As Action)
@@ -52,14 +54,28 @@ Public Module Programme
 
     Private Sub RepondreAuxBoites(ByVal sender As Object, ByVal e As EventArgs)
         For Each boite As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If boite.GetType().Name = "DialogForm" AndAlso boite.Visible Then RepondreAuFichier(boite)
             If boite.GetType().Name <> "MessageBoxForm" OrElse Not boite.Visible Then Continue For
             Messages.Add(CStr(boite.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(boite)))
             Dim boutons = CType(boite.GetType().GetField("buttons", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(boite), Button())
-            Dim resultats = boutons.Where(Function(b) b IsNot Nothing).Select(Function(b) b.DialogResult).ToList()
-            Dim reponse As DialogResult = If(resultats.Contains(DialogResult.Yes), DialogResult.Yes, DialogResult.OK)
+            ' Mono's buttons carry no DialogResult (their Click sets the box's): Yes is known by its text.
+            Dim reponse As DialogResult = If(boutons.Any(Function(b) b IsNot Nothing AndAlso b.Text = "Yes"), DialogResult.Yes, DialogResult.OK)
             If Reponses.Count > 0 Then reponse = Reponses.Dequeue()
             boite.DialogResult = reponse
         Next
+    End Sub
+
+    ''' <summary>Mono's file dialog (a CommonDialog's DialogForm): FichierChoisi typed in and accepted, else Cancel.</summary>
+    Private Sub RepondreAuFichier(ByVal boite As Form)
+        Dim dialogue As Object = boite.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(boite)
+        Dim champ = Function(nom As String) GetType(FileDialog).GetField(nom, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialogue)
+        If FichierChoisi Is Nothing Then
+            boite.DialogResult = DialogResult.Cancel
+            Return
+        End If
+        CType(champ("fileNameComboBox"), ComboBox).Text = FichierChoisi
+        FichierChoisi = Nothing
+        CType(champ("openSaveButton"), Button).PerformClick()
     End Sub
 
     ''' <summary>A copy of the empty database that ships beside the program, in a folder of its own.</summary>
@@ -101,6 +117,7 @@ Public MustInherit Class TestFenetres
         Base = NouvelleBase()
         Messages.Clear()
         Reponses.Clear()
+        FichierChoisi = Nothing
         Ui(Sub()
                ObteRio.My.Settings.Reset()
                ' The start takes the database recorded in the registry; the update server is a
