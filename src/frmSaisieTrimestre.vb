@@ -370,7 +370,7 @@ Public Class frmSaisieTrimestre
                         sw.WriteLine(Chaine)
                     Next
                     sw.Close()
-                    MsgBox("Votre fichier " & NOM_FICHIER & " a été généré avec succès.", MsgBoxStyle.Information)
+                    MsgBox("Votre fichier " & SaveFileDialog1.FileName & " a été généré avec succès.", MsgBoxStyle.Information)
                     Try
                         '**************************************************************************************************************************************
                         'Incrémentation Obligatoire en cas de version d'EVALUATION
@@ -643,6 +643,7 @@ Public Class frmSaisieTrimestre
             btnAnnuler.Text = "&Quitter"
             txtNomPrenom.Text = ""
             txtMatRALRENIANum.Text = ""
+            txtMatRALRENIAClef.Text = ""
             txtCIN.Text = ""
             txtNumInterne.Text = ""
             txtBrut1.Text = "0"
