@@ -11,17 +11,12 @@ Public Class SaisieTrimestreTests
     End Property
 
     ''' <summary>Dossier D01 (exercice 2024, regimes CNS and SIVP) opened from the main window, then a quarter's entry window.</summary>
-    Private Sub Ouvrir(ByVal trimestre As Func(Of ToolStripItem))
-        Sql(Base, "INSERT INTO _001_SOCIETES (STE_ID, STE_RAISON, STE_MAT_MATRICULE, STE_MAT_CLEF) VALUES ('D01', 'SOCIETE UN', '1234567', '8')")
-        Sql(Base, "INSERT INTO _002_EXERCICES (EXE_DOSSIER, EXE_EXERCICE) VALUES ('D01', '2024')")
+    Private Sub OuvrirLeTrimestre(ByVal trimestre As Func(Of ToolStripItem))
+        UnDossier("2024")
+        Sql(Base, "UPDATE _001_SOCIETES SET STE_MAT_CLEF = '8'")
         Sql(Base, "INSERT INTO _002_REGIMES (RGM_DOSSIER, RGM_ID_REGIME, RGM_ID_INTITULE, RGM_CODE_EXPLOITATION) VALUES ('D01', 'SIVP', 'Stage SIVP', '12')")
-        Ui(Sub()
-               Principal.Show()
-               Principal.mnuFiOuvrir.PerformClick()
-               Principal.dtgvBénéficiaires.CurrentCell = Principal.dtgvBénéficiaires(0, 0)
-               Declencher(Principal.dtgvBénéficiaires, "OnCellDoubleClick", New DataGridViewCellEventArgs(0, 0))
-               trimestre().PerformClick()
-           End Sub)
+        Ouvrir()
+        Ui(Sub() trimestre().PerformClick())
     End Sub
 
     ''' <summary>A declaration line: dossier, exercice, regime, quarter, order number, name, total.</summary>
@@ -46,7 +41,7 @@ Public Class SaisieTrimestreTests
 
     <Fact>
     Public Sub SaisirModifierEtSupprimerUneLigne()
-        Ouvrir(Function() Principal.mnuTrAnnexe1)
+        OuvrirLeTrimestre(Function() Principal.mnuTrAnnexe1)
         Ui(Sub()
                Assert.Equal("Saisie Trimestre 1-2024", Saisie.Text)
                Assert.False(Principal.mnuTraitements.Enabled Or Principal.tlstrpSaTrimestre1.Enabled Or Principal.tlstrpSaTrimestre4.Enabled)
@@ -92,7 +87,7 @@ Public Class SaisieTrimestreTests
         Ligne("D01", "2024", "CNS", "T2", "000007", "B", 1)
         Ligne("D01", "2024", "SIVP", "T2", "000003", "C", 1)
         Ligne("D01", "2024", "CNS", "T3", "000020", "D", 1)
-        Ouvrir(Function() Principal.tlstrpSaTrimestre2)
+        OuvrirLeTrimestre(Function() Principal.tlstrpSaTrimestre2)
         Ui(Sub()
                Assert.Equal({"Saisie Trimestre 2-2024", "CNS", "000008"}, {Saisie.Text, Saisie.cmbRégimePaie.Text, Saisie.txtNumOrdre.Text})
                Assert.Equal(2, Saisie.dtgvDétails.Rows.Count)
@@ -104,7 +99,7 @@ Public Class SaisieTrimestreTests
 
     <Fact>
     Public Sub UneNouvelleLigneNeGardePasLaClefDeLaPrecedente()
-        Ouvrir(Function() Principal.mnuTrAnnexe1)
+        OuvrirLeTrimestre(Function() Principal.mnuTrAnnexe1)
         Ui(Sub()
                Saisir("UN", "12", "1", "2", "3")
                Saisie.btnValider.PerformClick()
@@ -119,7 +114,7 @@ Public Class SaisieTrimestreTests
         Ligne("D01", "2023", "CNS", "T4", "000001", "BEN SALAH ALI", 1)
         Ligne("D01", "2024", "CNS", "T1", "000001", "TRABELSI MONA", 1)
         Ligne("D02", "2024", "CNS", "T1", "000001", "SALHI SAMI", 1)
-        Ouvrir(Function() Principal.mnuTrAnnexe1)
+        OuvrirLeTrimestre(Function() Principal.mnuTrAnnexe1)
         Dim liste As frmListeRechercheBénéficiaire = Nothing
         Ui(Sub()
                Saisie.txtNomPrenom.Text = "SAL"
@@ -149,7 +144,7 @@ Public Class SaisieTrimestreTests
         Ligne("D01", "2024", "CNS", "T1", "000002", "B", 200)
         Ligne("D01", "2024", "CNS", "T2", "000001", "ANCIENNE", 9)
         Ligne("D01", "2024", "CNS", "T2", "000005", "ANCIENNE", 9)
-        Ouvrir(Function() Principal.mnuTrAnnexe2)
+        OuvrirLeTrimestre(Function() Principal.mnuTrAnnexe2)
         For Each sansMontants As Boolean In {True, False}
             Dim copie As frmDupliquer = Nothing
             Ui(Sub()
@@ -174,7 +169,7 @@ Public Class SaisieTrimestreTests
 
     <Fact>
     Public Sub GenererLeFichierEstRefuseEnDemoEtSansLigne()
-        Ouvrir(Function() Principal.mnuTrAnnexe1)
+        OuvrirLeTrimestre(Function() Principal.mnuTrAnnexe1)
         Ui(Sub()
                Saisie.btnGénérerTexte.PerformClick()
                ObteRio.My.Settings.lblEMPType = CRYPTAGE.MD55("PME")
@@ -191,7 +186,7 @@ Public Class SaisieTrimestreTests
         Next
         Ligne("D01", "2024", "CNS", "T1", "000001", "AUTRE REGIME", 1)
         Dim fichier As String = IO.Path.Combine(IO.Path.GetDirectoryName(Base), "declaration.txt")
-        Ouvrir(Function() Principal.mnuTrAnnexe1)
+        OuvrirLeTrimestre(Function() Principal.mnuTrAnnexe1)
         Ui(Sub()
                ObteRio.My.Settings.lblEMPType = CRYPTAGE.MD55("PME")
                Saisie.cmbRégimePaie.Text = "SIVP"
