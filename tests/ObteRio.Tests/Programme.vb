@@ -24,6 +24,11 @@ Public Module Programme
                 FilUi = New Thread(AddressOf Boucle) With {.IsBackground = True}
                 FilUi.SetApartmentState(ApartmentState.STA)
                 FilUi.Start()
+                ' The UI thread ends before the process does: Mono can fail to abort it at exit.
+                AddHandler AppDomain.CurrentDomain.ProcessExit, Sub()
+                                                                  Travaux.CompleteAdding()
+                                                                  FilUi.Join(5000)
+                                                              End Sub
             End If
         End SyncLock
         Dim erreur As Exception = Nothing
