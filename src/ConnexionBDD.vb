@@ -94,11 +94,9 @@ Module ConnexionBDD
     End Function
 
     ''' <summary>
-    ''' Runs the given SELECT as it is written, but for its "double-quoted" texts: Jet reads them
-    ''' as texts, SQLite as the column of that name when there is one; they are given as 'texts'.
+    ''' Runs the given SELECT as it is written.
     ''' </summary>
     Public Function DTS_SQL_PERSONNALISE(ByVal _PATH As String, ByVal _SQL As String, ByVal _NOM_TABLE As String) As DataSet
-        _SQL = System.Text.RegularExpressions.Regex.Replace(_SQL, "'(?:[^']|'')*'|""((?:[^""]|"""")*)""", Function(M) If(M.Groups(1).Success, "'" & M.Groups(1).Value.Replace("""""", """").Replace("'", "''") & "'", M.Value))
         Using CONNEXION As SqliteConnection = OUVRIR_CONNEXION(_PATH), COMMANDE As New SqliteCommand(_SQL)
             Return LIRE(CONNEXION, COMMANDE, _NOM_TABLE)
         End Using

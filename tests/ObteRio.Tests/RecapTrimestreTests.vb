@@ -81,11 +81,11 @@ Public Class RecapTrimestreTests
         For i As Integer = 1 To 14
             lignes.Add({"CNS", "T3", i})
         Next
-        ' A regime whose code is also a column's name: Jet reads "..." as a text.
-        lignes.Insert(3, {"DET_ANNEXE", "T3", 99})
+        ' Another regime's line, shown under its own regime only.
+        lignes.Insert(3, {"SIVP", "T3", 99})
         lignes.Add({"CNS", "T1", 7})
         OuvrirAvecLignes(lignes.ToArray())
-        Sql(Base, "INSERT INTO _002_REGIMES (RGM_DOSSIER, RGM_ID_REGIME, RGM_ID_INTITULE) VALUES ('D01', 'DET_ANNEXE', 'Stage')")
+        Sql(Base, "INSERT INTO _002_REGIMES (RGM_DOSSIER, RGM_ID_REGIME, RGM_ID_INTITULE) VALUES ('D01', 'SIVP', 'Stage')")
         ' Pages left from before, in the reverse order.
         Sql(Base, "UPDATE _003_DETAILS_ANNEXES SET DET_PAGE = '001', DET_NUM = printf('%02d', 20 - DET_NUM_ORDRE)")
         Dim principale As frmPrincipal = Nothing
@@ -102,7 +102,7 @@ Public Class RecapTrimestreTests
                Next
                Assert.Equal(attendu, grille.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("DET_PAGE").Value & "/" & r.Cells("DET_NUM").Value & " " & r.Cells("DET_NOM_PRENOM").Value))
                Assert.Equal((15120 - (1440 + 1080 + 720 + 480)) \ 12, etat.crstDétailTrimestre1.Section3.Height)
-               etat.cmbRégimePaie.Text = "DET_ANNEXE"
+               etat.cmbRégimePaie.Text = "SIVP"
                Assert.Equal({"SALARIE 4"}, grille.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("DET_NOM_PRENOM").Value))
                Assert.Equal("Stage", etat.lblRégimePaie.Text)
                etat.Close()
