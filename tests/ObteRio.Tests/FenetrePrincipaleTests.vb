@@ -7,13 +7,23 @@ Public Class FenetrePrincipaleTests
     Public Sub LeDemarragePlaceLaBaseEtMontreLaLicence()
         Dim attendu As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "Quanelor Consult", "ObteRio", "ObteRio.db")
         If IO.File.Exists(attendu) Then IO.File.Delete(attendu)
+        ' A new install: no database recorded, no settings saved yet.
+        For Each reglages As String In IO.Directory.GetFiles(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "user.config", IO.SearchOption.AllDirectories)
+            IO.File.Delete(reglages)
+        Next
         Ui(Sub()
+               ObteRio.My.Settings.Reload()
+               ObteRio.My.Settings("UrlServeurMAJ") = "http://127.0.0.1:1/"
                Clefs_Registres.ENREGISTRER_PATH_REGISTRE("")
                Principal.Show()
                Assert.True(IO.File.Exists(attendu))
                Assert.Equal(attendu, Clefs_Registres.PATH_MDB_SELON_REGISTRE().Replace("\", "/"))
                Assert.Equal("Démo", Principal.lblVersionActuelle.Text)
                Assert.True(Principal.mnuFichier.Enabled And Principal.ToolStripHor.Enabled)
+               ' The settings saved on leaving are those of the next start, the licence type included.
+               ObteRio.My.Settings.Save()
+               ObteRio.My.Settings.Reload()
+               Assert.Equal(CRYPTAGE.MD55("PR"), ObteRio.My.Settings.lblEMPType)
            End Sub)
     End Sub
 
