@@ -21,7 +21,22 @@ Module Mise_En_forme_Grille
             For Each LIGNE As DataGridViewRow In .Rows
                 LIGNE.Height = .RowTemplate.Height
             Next
+            ' Mono makes new columns each time the grid is bound again, their headers, widths and
+            ' looks lost (.NET keeps the columns of the same fields): each takes back its own.
+            Dim ANCIENNES As New Dictionary(Of String, DataGridViewColumn)
+            AddHandler .ColumnRemoved, Sub(s, e) ANCIENNES(e.Column.DataPropertyName) = e.Column
+            AddHandler .ColumnAdded, Sub(s, e) REPRENDRE_COLONNE(e.Column, ANCIENNES)
         End With
+    End Sub
+
+    Private Sub REPRENDRE_COLONNE(ByVal COLONNE As DataGridViewColumn, ByVal ANCIENNES As Dictionary(Of String, DataGridViewColumn))
+        Dim ANCIENNE As DataGridViewColumn = Nothing
+        If COLONNE.DataPropertyName = "" OrElse Not ANCIENNES.TryGetValue(COLONNE.DataPropertyName, ANCIENNE) Then Exit Sub
+        COLONNE.Visible = ANCIENNE.Visible
+        COLONNE.HeaderText = ANCIENNE.HeaderText
+        COLONNE.Width = ANCIENNE.Width
+        COLONNE.AutoSizeMode = ANCIENNE.AutoSizeMode
+        COLONNE.DefaultCellStyle = ANCIENNE.DefaultCellStyle
     End Sub
 
     ''' <summary>

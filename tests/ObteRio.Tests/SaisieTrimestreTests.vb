@@ -55,6 +55,9 @@ Public Class SaisieTrimestreTests
                Assert.Equal({"000001", "00012345", "12", "BEN SALAH ALI", "01234567"}, {ligne("DET_NUM_ORDRE"), ligne("DET_RALRENIA_SALARIE"), ligne("DET_RALRENIA_CLEF"), ligne("DET_NOM_PRENOM"), ligne("DET_CIN")})
                Assert.Equal({1000.5D, 1000.25D, 999.125D, 2999.875D}, {ligne("DET_SAL_BRUT1"), ligne("DET_SAL_BRUT2"), ligne("DET_SAL_BRUT3"), ligne("DET_SAL_TOTAL")})
                Assert.Equal("000002", Saisie.txtNumOrdre.Text)
+               ' The grid, bound again, keeps its columns as the window set them.
+               Assert.Equal({False, True}, {Saisie.dtgvDétails.Columns(0).Visible, Saisie.dtgvDétails.Columns(9).Visible})
+               Assert.Equal("Nom & Prénom", Saisie.dtgvDétails.Columns(9).HeaderText)
                ' Editer on the grid's line, then Modifier.
                Saisie.dtgvDétails.CurrentCell = Saisie.dtgvDétails(9, 0)
                Saisie.cntxtGEditer.PerformClick()
