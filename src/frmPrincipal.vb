@@ -14,11 +14,11 @@ Partial Public Class frmPrincipal
         Catch ex As Exception
         End Try
 
+        ' The user's application data folder, where the program keeps its files.
+        Dim DOSSIER As String = System.Environment.GetFolderPath(System.Environment.SpecialFolder.ApplicationData) & "\Quanelor Consult\ObteRio"
         My.Settings.lblPathMDB = PATH_MDB_SELON_REGISTRE()
         If My.Settings.lblPathMDB = "" Then
-            ' First start: the empty database that ships beside the program goes to the user's
-            ' application data folder.
-            Dim DOSSIER As String = System.Environment.GetFolderPath(System.Environment.SpecialFolder.ApplicationData) & "\Quanelor Consult\ObteRio"
+            ' First start: the empty database that ships beside the program goes there.
             My.Computer.FileSystem.CreateDirectory(DOSSIER)
             PLACER_BDD_DANS_EMPLACEMENT_DEFAUT(My.Application.Info.DirectoryPath & "\ObteRio.db", DOSSIER & "\ObteRio.db")
             My.Settings.lblPathMDB = DOSSIER & "\ObteRio.db"
@@ -26,7 +26,7 @@ Partial Public Class frmPrincipal
         End If
         ' The import's spreadsheet template that ships beside the program goes to the Templates
         ' folder, where the import window's Excel button opens it; one already there is kept.
-        Dim MODELES As String = System.Environment.GetFolderPath(System.Environment.SpecialFolder.ApplicationData) & "\Quanelor Consult\ObteRio\Templates"
+        Dim MODELES As String = DOSSIER & "\Templates"
         My.Computer.FileSystem.CreateDirectory(MODELES)
         PLACER_BDD_DANS_EMPLACEMENT_DEFAUT(My.Application.Info.DirectoryPath & "\Modèle de saisie RALRENIA.xlt", MODELES & "\Modèle de saisie RALRENIA.xlt")
 
