@@ -6,6 +6,8 @@ Public Class frmExercices
     Dim DTS_EXERCICES As DataSet
     Dim DTT_EXERCICES As DataTable
     Dim DTR_EXERCICES As DataRow
+    ' Set once an exercise is added in this window, so that its closing loads the main window's menu.
+    Dim EXERCICE_AJOUTE As Boolean
 
     Public Sub New()
         InitializeComponent()
@@ -45,7 +47,7 @@ Public Class frmExercices
 
     ''' <summary>
     ''' Adds the year typed as a new exercise of the dossier. The main window loads it into its
-    ''' exercise menu when the dossier is opened again.
+    ''' exercise menu when this window closes.
     ''' </summary>
     Private Sub btnValider_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnValider.Click
         Dim EXERCICE As String = Trim(txtExercice.Text)
@@ -69,6 +71,15 @@ Public Class frmExercices
         ' The row joins the grid's table and the database at once.
         AJOUTER_ENREGISTREMENT_A_DATASET(DTR_EXERCICES, DTS_EXERCICES, DTT_EXERCICES, My.Settings.lblPathMDB, TABLE_EXERCICES)
         txtExercice.Clear()
+        EXERCICE_AJOUTE = True
+    End Sub
+
+    ''' <summary>
+    ''' Checking an exercise in the main window closes every window, so the exercises are loaded
+    ''' there once this one has closed, and only when one was added.
+    ''' </summary>
+    Private Sub frmExercices_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        If EXERCICE_AJOUTE Then frmPrincipal.CHARGER_EXERCICES_DOSSIER()
     End Sub
 
 End Class

@@ -276,20 +276,6 @@ Partial Public Class frmPrincipal
     End Sub
     Private Sub Sélectionner_Ligne_Grille(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
-        'Toutes les créations de menu retour écran exercice doivent être cachées avant que l'exercice du dossier cliqué soit chargé
-
-        menuFeExercice01.Visible = False
-        menuFeExercice02.Visible = False
-        menuFeExercice03.Visible = False
-        menuFeExercice04.Visible = False
-        menuFeExercice05.Visible = False
-        menuFeExercice06.Visible = False
-        menuFeExercice07.Visible = False
-        menuFeExercice08.Visible = False
-        menuFeExercice09.Visible = False
-        menuFeExercice10.Visible = False
-
-
         Dim Indx As Integer
         ' The row is taken from CurrentRow, which a double-click has just selected, since
         ' selection covers the full row and only one row at a time.
@@ -304,14 +290,46 @@ Partial Public Class frmPrincipal
 
         ToolStripVert.Enabled = True
         mnuInitialisations.Enabled = True
-        mnuTraitements.Enabled = True
-        mnuRestitutions.Enabled = True
         mnuFiFermer.Enabled = True
         mnuFiAProposDossier.Enabled = True
 
         ' The chooser is closed before the exercises are loaded, because only the main window's
         ' menus are needed from here on.
         frmListeChoixBénéficiaires.Close()
+
+        CHARGER_EXERCICES_DOSSIER()
+        ' With no exercise for this company, the exercises window opens, so one can be created.
+        If Not mnuTraitements.Enabled Then frmExercices.Show()
+
+        ' This runs whether or not the company has exercises.
+        AJOUTER_LIGNE_CNS_AUX_REGIMES()
+
+        'FIN DE LA GESTION DES EXERCICES
+
+    End Sub
+
+    ''' <summary>
+    ''' Loads the open dossier's exercises into Fenêtres, the last one checked and current, and
+    ''' turns Traitements and Restitutions on when there is at least one. Opening a dossier and
+    ''' closing the exercises window after an exercise was added call it.
+    ''' </summary>
+    Friend Sub CHARGER_EXERCICES_DOSSIER()
+        'Toutes les créations de menu retour écran exercice doivent être cachées avant que l'exercice du dossier cliqué soit chargé
+
+        menuFeExercice01.Visible = False
+        menuFeExercice02.Visible = False
+        menuFeExercice03.Visible = False
+        menuFeExercice04.Visible = False
+        menuFeExercice05.Visible = False
+        menuFeExercice06.Visible = False
+        menuFeExercice07.Visible = False
+        menuFeExercice08.Visible = False
+        menuFeExercice09.Visible = False
+        menuFeExercice10.Visible = False
+
+
+        mnuTraitements.Enabled = True
+        mnuRestitutions.Enabled = True
 
         Dim DTS14 As DataSet
         Dim t14 As DataTable
@@ -411,18 +429,10 @@ Partial Public Class frmPrincipal
                 End Select
             Next w03_Intndx
         Else
-            ' With no exercise for this company, Traitements and Restitutions are turned off and
-            ' the exercises window opens, so one can be created.
+            ' With no exercise for this company, Traitements and Restitutions are turned off.
             mnuTraitements.Enabled = False
             mnuRestitutions.Enabled = False
-            frmExercices.Show()
         End If
-
-        ' This runs whether or not the company has exercises.
-        AJOUTER_LIGNE_CNS_AUX_REGIMES()
-
-        'FIN DE LA GESTION DES EXERCICES
-
     End Sub
 
 
@@ -446,6 +456,8 @@ Partial Public Class frmPrincipal
         mnuInitialisations.Enabled = False
         mnuTraitements.Enabled = False
         mnuRestitutions.Enabled = False
+        mnuFiFermer.Enabled = False
+        mnuFiAProposDossier.Enabled = False
     End Sub
 
     Private Sub mnuTrAnnexe2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTrAnnexe2.Click

@@ -68,7 +68,7 @@ Public Class FenetrePrincipaleTests
                Principal.mnuFiFermer.PerformClick()
                Assert.Empty(Principal.MdiChildren)
                Assert.Equal("ObteRio", Principal.Text)
-               Assert.False(Principal.mnuTraitements.Enabled Or Principal.mnuInitialisations.Enabled Or Principal.ToolStripVert.Enabled)
+               Assert.False(Principal.mnuTraitements.Enabled Or Principal.mnuInitialisations.Enabled Or Principal.ToolStripVert.Enabled Or Principal.mnuFiFermer.Enabled Or Principal.mnuFiAProposDossier.Enabled)
                Assert.Equal("", ObteRio.My.Settings.lblCodeDossier)
            End Sub)
     End Sub

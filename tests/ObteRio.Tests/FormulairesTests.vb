@@ -19,9 +19,11 @@ Public Class FormulairesTests
                Assert.Equal(1, f.dtgvExercices.Rows.Count)
            End Sub)
         Assert.Equal({"Veuillez saisir l'exercice : une année sur quatre chiffres.", "L'exercice 2024 existe déjà pour ce dossier."}, Messages)
-        Ouvrir()
+        ' Closing the window loads the new exercise in Fenêtres, without opening the dossier again.
+        Ui(Sub() ObteRio.My.MyProject.Forms.frmExercices.btnAnnuler.PerformClick())
         Ui(Sub()
-               Assert.True(Principal.menuFeExercice01.Checked And Principal.mnuTraitements.Enabled)
+               Assert.Empty(Principal.MdiChildren)
+               Assert.True(Principal.menuFeExercice01.Checked And Principal.menuFeExercice01.Available And Principal.mnuTraitements.Enabled)
                Assert.Equal("2024", Principal.menuFeExercice01.Text)
                Assert.Equal("2024", ObteRio.My.Settings.lblExercice_En_Cours)
            End Sub)
