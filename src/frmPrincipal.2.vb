@@ -246,20 +246,24 @@ Partial Public Class frmPrincipal
 #End Region
 
     Private Sub mnuReAnnexe1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuReAnnexe1.Click
-        ' frmEtat is the shared default instance, and TRIMESTRE must be set before Show. Showing
-        ' an instance that is already open does not raise Load again.
+        ' frmEtat is the shared default instance, and TRIMESTRE must be set before Show. An
+        ' instance already open is closed first, so that its Load runs again for this quarter.
+        frmEtat.Close()
         frmEtat.TRIMESTRE = "T1"
         frmEtat.Show()
     End Sub
     Private Sub mnuReAnnexe2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuReAnnexe2.Click
+        frmEtat.Close()
         frmEtat.TRIMESTRE = "T2"
         frmEtat.Show()
     End Sub
     Private Sub mnuReAnnexe3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuReAnnexe3.Click
+        frmEtat.Close()
         frmEtat.TRIMESTRE = "T3"
         frmEtat.Show()
     End Sub
     Private Sub mnuReAnnexe4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuReAnnexe4.Click
+        frmEtat.Close()
         frmEtat.TRIMESTRE = "T4"
         frmEtat.Show()
     End Sub

@@ -458,7 +458,8 @@ Partial Public Class frmRecapTrimestre
         End If
 
         ' The quarter and regime are passed to the report form before Show, so it opens on the
-        ' same selection as this form.
+        ' same selection as this form. One already open is closed first, so that its Load runs again.
+        frmEtatRecap.Close()
         frmEtatRecap.TRIMESTRE = TRIMESTRE
         frmEtatRecap.REGIME = cmbRégimePaie.Text
 
@@ -474,12 +475,12 @@ Partial Public Class frmRecapTrimestre
 
         MODIFIER_LABEL_REGIME(cmbRégimePaie.Text)
 
-        ' The save flag is cleared before the fields for the new regime are loaded.
-        btnEnregistrer.Enabled = False
-
         ' The regime ID is the combo text, and the dossier and fiscal year come from the
         ' application settings.
         REAGIR_AU_CHANGEMENT_DE_REGIME(My.Settings.lblCodeDossier, My.Settings.lblExercice_En_Cours, cmbRégimePaie.Text, TRIMESTRE)
+
+        ' The save flag is cleared once the fields for the new regime are loaded, since filling them sets it.
+        btnEnregistrer.Enabled = False
     End Sub
     Private Sub MODIFIER_LABEL_REGIME( _
             ByVal REGIME_ID As String)
@@ -526,6 +527,16 @@ Partial Public Class frmRecapTrimestre
             ' When no record exists yet, default values are computed and saved at once. Otherwise
             ' the stored values are loaded, and the user is told how to recompute them.
             Case True
+                ' The boxes typed by the user go back to their values at the window's opening,
+                ' so that the previous regime's are not saved with this one.
+                txtPénalités.Text = "0"
+                cmbModePaiement.SelectedIndex = -1
+                txtChèqueNum.Text = ""
+                txtBanque.Text = ""
+                txtRIB.Text = ""
+                txtMandat.Text = ""
+                txtFaitA.Text = ""
+                txtObservations.Text = ""
                 ' *** 2.1. Assiettes: S.A., A.T., T.A. Taux: S.S. A.T. T.A. et Effectifs : E.P., E.O., E.T.
                 ' *** 2.2. Emoluments. A partir des Assiettes et des Taux et Effectifs
                 ACTUALISER_LES_VALEURS_DES_CHAMPS(DOSSIER, EXERCICE, REGIME, TRIMESTRE)

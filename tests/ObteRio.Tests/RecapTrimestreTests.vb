@@ -25,6 +25,7 @@ Public Class RecapTrimestreTests
     Public Sub RecapTrimestre()
         OuvrirAvecLignes({"CNS", "T2", 1000.5}, {"CNS", "T1", 7}, {"CNS", "T2", 2000.25}, {"SIVP", "T2", 99})
         Sql(Base, "UPDATE _002_REGIMES SET RGM_TAUX_SECURITE = 16.57, RGM_TAUX_ACCIDENT = 1.5")
+        Sql(Base, "INSERT INTO _002_REGIMES (RGM_DOSSIER, RGM_ID_REGIME, RGM_ID_INTITULE) VALUES ('D01', 'SIVP', 'Stage')")
         Dim principale As frmPrincipal = Nothing
         Dim recap As frmRecapTrimestre = Nothing
         Ui(Sub()
@@ -40,6 +41,9 @@ Public Class RecapTrimestreTests
                Assert.Equal(542.235, Trimestres().Rows(0)("TRM_APAYER_TOTAL"))
                recap.txtSécuritéTaux.Text = "20"
                recap.txtPénalités.Text = "10"
+               recap.cmbModePaiement.Text = "Chèque"
+               recap.txtChèqueNum.Text = "123"
+               recap.txtFaitA.Text = "TUNIS"
                Assert.Equal({"600,150", "655,161"}, {recap.txtSécuritéAPayer.Text.Trim(), recap.txtTotalAPayer.Text.Trim()})
                recap.btnEnregistrer.PerformClick()
                Dim ligne As DataRow = Trimestres().Rows.Cast(Of DataRow).Single()
@@ -52,6 +56,10 @@ Public Class RecapTrimestreTests
                Assert.Equal(1, apercu.Rows.Count)
                Assert.Equal({"SOCIETE UN", "T2", 655.161}, {apercu.Rows(0).Cells("STE_RAISON").Value, apercu.Rows(0).Cells("TRM_TRIMESTRE").Value, apercu.Rows(0).Cells("TRM_APAYER_TOTAL").Value})
                ObteRio.My.MyProject.Forms.frmEtatRecap.Close()
+               ' A regime without recap gets its own computed row, none of the previous regime's typed values.
+               recap.cmbRégimePaie.Text = "SIVP"
+               Dim sivp As DataRow = Trimestres().Select("TRM_ANNEXE = 'SIVP'").Single()
+               Assert.Equal({0.0, "", "", ""}, {sivp("TRM_APAYER_PENALITES"), sivp("TRM_PAIEMENT_MODE"), sivp("TRM_PAIEMENT_CHQ_NUM"), sivp("TRM_FAIT_A")})
                recap.btnAnnuler.PerformClick()
            End Sub)
         Ui(Sub()
@@ -69,6 +77,7 @@ Public Class RecapTrimestreTests
                Dim recap As frmRecapTrimestre = ObteRio.My.MyProject.Forms.frmRecapTrimestre
                Assert.Equal({"5 000,000", "10,00", "5,000", "3"}, {recap.txtSécuritéAss.Text, recap.txtSécuritéTaux.Text, recap.txtPénalités.Text, recap.txtEffectifTotal.Text})
                Assert.Equal({"Si vous voulez recalculer les effectifs, les assiettes et les taux, cliquer sur le bouton 'ACTUALISER'."}, Messages)
+               Assert.False(recap.btnEnregistrer.Enabled)
                recap.btnActualiser.PerformClick()
                Dim ligne As DataRow = Trimestres().Rows.Cast(Of DataRow).Single()
                Assert.Equal({1000.0, 25.75, 0.5, 5.0, 1.0}, {ligne("TRM_ASSIETTE_SECURITE"), ligne("TRM_TAUX_SECURITE"), ligne("TRM_TAUX_ACCIDENT"), ligne("TRM_APAYER_PENALITES"), ligne("TRM_EFFECTIF_TOTAL")})
@@ -105,6 +114,12 @@ Public Class RecapTrimestreTests
                etat.cmbRégimePaie.Text = "SIVP"
                Assert.Equal({"SALARIE 4"}, grille.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("DET_NOM_PRENOM").Value))
                Assert.Equal("Stage", etat.lblRégimePaie.Text)
+               ' Another quarter asked while the window is open shows that quarter's lines.
+               principale.mnuReAnnexe1.PerformClick()
+           End Sub)
+        Ui(Sub()
+               Dim etat As frmEtat = ObteRio.My.MyProject.Forms.frmEtat
+               Assert.Equal({"SALARIE 16"}, GrilleDe(etat.CrystalReportViewer1).Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("DET_NOM_PRENOM").Value))
                etat.Close()
            End Sub)
         Ui(Sub() Assert.True(principale.Visible))
