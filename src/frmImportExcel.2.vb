@@ -97,9 +97,9 @@ Partial Public Class frmImportExcel
                 ii += 1
             Loop
 
-            ' Spreadsheet text usually ends with a line feed, so the last split element is empty
-            ' and its grid row is removed here.
-            dtgvImportFromExcel.Rows.RemoveAt(dtgvImportFromExcel.Rows.Count - 1)
+            ' Spreadsheet text ends with a line feed, so the last split element is empty and its
+            ' grid row is removed here; the grid's own copy ends without one and keeps every row.
+            If pastedRows(pastedRows.Length - 1) = "" Then dtgvImportFromExcel.Rows.RemoveAt(dtgvImportFromExcel.Rows.Count - 1)
 
         End If
 

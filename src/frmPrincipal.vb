@@ -56,11 +56,23 @@ Partial Public Class frmPrincipal
     ''' Copier and Coller go to the import window when it is the active one.
     ''' </summary>
     Private Sub mnuEdCopier_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEdCopier.Click
-        If ACTIVE_FORM IsNot Nothing AndAlso ACTIVE_FORM Is Me.ActiveMdiChild Then CType(ACTIVE_FORM, frmImportExcel).COPYY()
+        Try
+            If ACTIVE_FORM IsNot Nothing AndAlso ACTIVE_FORM Is Me.ActiveMdiChild Then CType(ACTIVE_FORM, frmImportExcel).COPYY()
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
     End Sub
 
     Private Sub mnuEdColler_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEdColler.Click
-        If ACTIVE_FORM IsNot Nothing AndAlso ACTIVE_FORM Is Me.ActiveMdiChild Then CType(ACTIVE_FORM, frmImportExcel).PASTEE()
+        Try
+            If ACTIVE_FORM IsNot Nothing AndAlso ACTIVE_FORM Is Me.ActiveMdiChild Then
+                CType(ACTIVE_FORM, frmImportExcel).PASTEE()
+                ' After each paste, the next Cancel press clears the grid instead of closing the form.
+                CType(ACTIVE_FORM, frmImportExcel).btnAnnuler.Text = "&Annuler"
+            End If
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
     End Sub
 
     Private Sub mnuFeMosaiqueVerticale_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFeMosaiqueVerticale.Click

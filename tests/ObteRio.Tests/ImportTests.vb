@@ -54,6 +54,16 @@ Public Class ImportTests
                Import.CntxtRALRENIASelectionner.PerformClick()
                Principal.mnuEdCopier.PerformClick()
                Assert.Equal("a" & vbTab & "b" & vbLf & "c" & vbTab & "d", Clipboard.GetText().Replace(vbCr, ""))
+               ' The grid's own copy, pasted back after Vider, gives every row again.
+               Import.CntxtMnuVider.PerformClick()
+               Import.btnAnnuler.Text = "&Quitter"
+               Principal.mnuEdColler.PerformClick()
+               Assert.Equal(2, grille.RowCount)
+               Assert.Equal("&Annuler", Import.btnAnnuler.Text)
+               ' Copier on an empty grid shows the error and the window stays.
+               Import.CntxtMnuVider.PerformClick()
+               Principal.mnuEdCopier.PerformClick()
+               Assert.Same(Import, Principal.ActiveMdiChild)
                Copier({"e", "f", "g"})
                Import.btnColler.PerformClick()
                Assert.Equal(1, grille.RowCount)
@@ -64,6 +74,7 @@ Public Class ImportTests
                Assert.Equal(3, grille.RowCount)
                Assert.Equal("j", grille(0, 2).Value)
            End Sub)
+        Assert.Single(Messages)
     End Sub
 
     <Fact>
