@@ -64,15 +64,8 @@ Partial Public Class frmPrincipal
     End Sub
 
     Private Sub mnuEdColler_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEdColler.Click
-        Try
-            If ACTIVE_FORM IsNot Nothing AndAlso ACTIVE_FORM Is Me.ActiveMdiChild Then
-                CType(ACTIVE_FORM, frmImportExcel).PASTEE()
-                ' After each paste, the next Cancel press clears the grid instead of closing the form.
-                CType(ACTIVE_FORM, frmImportExcel).btnAnnuler.Text = "&Annuler"
-            End If
-        Catch ex As Exception
-            MsgBox(ex.Message)
-        End Try
+        ' The window's own Coller button pastes, reports a failure and sets its Annuler caption.
+        If ACTIVE_FORM IsNot Nothing AndAlso ACTIVE_FORM Is Me.ActiveMdiChild Then CType(ACTIVE_FORM, frmImportExcel).btnColler.PerformClick()
     End Sub
 
     Private Sub mnuFeMosaiqueVerticale_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFeMosaiqueVerticale.Click
