@@ -20,6 +20,7 @@ Module BDD_MAJ_CHAMPS
     End Sub
 
     Private Sub APPLIQUER_VERSION(ByVal _PATH As String, ByVal _TABLE As String, ByVal _VERSION As String)
+        Dim m_ECHEC As Boolean = False
         ' FERME TOUTES LES FENETRES OUVERTES MIS A PART LA FENETRE DE MAJ
         For Each m_Form In frmPrincipal.MdiChildren
             ' THE UPDATE WINDOW STAYS OPEN BECAUSE IT SHOWS THE PROGRESS.
@@ -64,16 +65,18 @@ Module BDD_MAJ_CHAMPS
                 frmMAJ_BDD.ProgressBar1.Value = 40
                 frmMAJ_BDD.Refresh()
 
+                ' A FAILED UPDATE OF THE REGIMES LEAVES THE VERSION UNVALIDATED, SO THE NEXT OPENING
+                ' RUNS THE UPGRADE AGAIN.
                 Try
                     AJOUTER_CODE_0000_POUR_TOUS_REGIMES_DEJA_CREES(My.Settings.lblPathMDB, "_002_REGIMES")
-                Catch ex As Exception : End Try
+                Catch ex As Exception : m_ECHEC = True : End Try
 
                 frmMAJ_BDD.ProgressBar1.Value = 70
                 frmMAJ_BDD.Refresh()
 
-                ' THIS IS NOT IN A TRY AND RUNS WHETHER OR NOT THE EARLIER STEPS SUCCEEDED.
-                ' ONCE THIS ROW EXISTS, LATER START-UPS SKIP THE UPGRADE.
-                AJOUTER_LIGNE_VERSION(_PATH, _TABLE, "2_900", True)
+                ' THIS IS NOT IN A TRY AND RUNS ONLY WHEN THE REGIMES WERE UPDATED. ONCE THIS ROW
+                ' EXISTS, LATER START-UPS SKIP THE UPGRADE.
+                If Not m_ECHEC Then AJOUTER_LIGNE_VERSION(_PATH, _TABLE, "2_900", True)
                 frmMAJ_BDD.ProgressBar1.Value = 100
                 frmMAJ_BDD.Refresh()
 

@@ -12,11 +12,11 @@ Module SEPARATEUR_DECIMAL
             Dim iLen As Integer
             Locale = GetUserDefaultLCID()
             ' With a zero-length buffer GetLocaleInfo returns the size needed, terminating null
-            ' included; minus one leaves the separator length.
-            iLen = GetLocaleInfo(Locale, LOCALE_SDECIMAL, vbNullString, 0) - 1
+            ' included; the buffer takes it all and the null is cut off.
+            iLen = GetLocaleInfo(Locale, LOCALE_SDECIMAL, vbNullString, 0)
             lpLCData = Space(iLen)
             GetLocaleInfo(Locale, LOCALE_SDECIMAL, lpLCData, iLen)
-            DecimalSeparator = lpLCData
+            DecimalSeparator = Strings.Left(lpLCData, iLen - 1)
         End Get
         
         Set(ByVal strValue As String)

@@ -49,9 +49,8 @@ Module TestMatriculeRALRENIA
         ' Thirteen zeros are prepended but Right still keeps ten; longer input keeps only its last
         ' ten characters.
         IDENTIFIANT = Right$("0000000000000" & IDENTIFIANT, 10)
-        ' Double.TryParse follows the current culture's number rules, so the outcome can depend on
-        ' the user's decimal separator.
-        MATRICULE_EST_NUMERIQUE = Double.TryParse((IDENTIFIANT), Double.MinValue)
+        ' Long.TryParse takes digits only: no exponent, no decimal separator.
+        MATRICULE_EST_NUMERIQUE = Long.TryParse((IDENTIFIANT), Long.MinValue)
         If MATRICULE_EST_NUMERIQUE = False Then
             Return MATRICULE_EST_NUMERIQUE
         End If

@@ -238,8 +238,8 @@ Public Class frmAPropos
         Dim CearItemMatriculeParcourue As String
         Dim NbreLicence As Integer
 
-        ' This flag is shared by the RALRENIA checks and the fiscal-ID check. It holds the result of
-        ' whichever field changed last.
+        ' This flag is shared by the RALRENIA checks and the fiscal-ID check. A fiscal-ID edit sets it
+        ' from the fiscal ID alone, a RALRENIA edit from both.
         If MATRICULE_VALIDE = False Then
             MsgBox("Matricule fiscal erroné, veuillez le revoir.")
             Exit Sub
@@ -468,15 +468,15 @@ Public Class frmAPropos
     End Sub
 
     ''' <summary>
-    ''' Any edit of the RALRENIA number or key re-evaluates MATRICULE_VALIDE, replacing whatever the
-    ''' fiscal-ID check last set.
+    ''' Any edit of the RALRENIA number or key re-evaluates MATRICULE_VALIDE: True only when the
+    ''' RALRENIA number parses and the fiscal ID is valid too.
     ''' </summary>
     Private Sub txtMatriculeRALRENIA_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMatriculeRALRENIA.TextChanged
 
         Dim TxtVal As String
         TxtVal = Strings.Right("00000000" & txtMatriculeRALRENIA.Text, 8) & Strings.Right("00" & txtClef.Text, 2)
         Dim Test As Double = 0
-        If Double.TryParse(TxtVal, Test) Then
+        If Double.TryParse(TxtVal, Test) And TestMatriculeFiscal.TEST_STRUCTURE_MF_COMPLETE("1", txtMF.Text & cmbMatricule.Text & cmbCodeTVA.Text & cmbCodeCatégorie.Text & txtEtabSecondaire.Text) Then
             MATRICULE_VALIDE = True
         Else
             MATRICULE_VALIDE = False
@@ -496,7 +496,7 @@ Public Class frmAPropos
         Dim TxtVal As String
         TxtVal = Strings.Right("00000000" & txtMatriculeRALRENIA.Text, 8) & Strings.Right("00" & txtClef.Text, 2)
         Dim Test As Double = 0
-        If Double.TryParse(TxtVal, Test) Then
+        If Double.TryParse(TxtVal, Test) And TestMatriculeFiscal.TEST_STRUCTURE_MF_COMPLETE("1", txtMF.Text & cmbMatricule.Text & cmbCodeTVA.Text & cmbCodeCatégorie.Text & txtEtabSecondaire.Text) Then
             MATRICULE_VALIDE = True
         Else
             MATRICULE_VALIDE = False

@@ -136,8 +136,10 @@ Public Class frmDeclare
             Call MODIFIER_ENREGISTREMENT_A_DATASET(DTR_REGIME, DTS_REGIME, DTT_REGIME, My.Settings.lblPathMDB, TABLE_REGIME)
 
             Call METTRE_A_JOUR_LA_GRILLE()
-            Me.GRILLE_REGIME.Rows(Me.GRILLE_REGIME.Rows.Count - 1).Selected = True
-            Me.GRILLE_REGIME.FirstDisplayedScrollingRowIndex = Me.GRILLE_REGIME.Rows.Count - 1
+            ' The modified regime is selected, found by its ID in column 1.
+            For Each LIGNE As DataGridViewRow In Me.GRILLE_REGIME.Rows
+                If LIGNE.Cells(1).Value = Me.txtRégimeID.Text Then LIGNE.Selected = True : Me.GRILLE_REGIME.FirstDisplayedScrollingRowIndex = LIGNE.Index
+            Next
 
             ' Aide à la saisie
             Me.txtRégimeID.Text = ""

@@ -381,7 +381,7 @@ Partial Public Class frmImportExcel
             Dim p As New ProcessStartInfo
             ' UseShellExecute lets the shell open the template with the program associated with
             ' its extension.
-            p.WindowStyle = ProcessWindowStyle.Hidden
+            p.WindowStyle = ProcessWindowStyle.Normal
             Dim selected As String = ANNEXE
             p.FileName = System.Environment.GetFolderPath(System.Environment.SpecialFolder.ApplicationData) _
                         & "\Quanelor Consult\ObteRio\Templates\Modèle de saisie RALRENIA.xlt"

@@ -479,10 +479,8 @@ Partial Public Class frmImportExcel
             Dim j As Integer
             j = mouseLocation.ColumnIndex 'recuperer le nombre de colonne
             GESTION_COLONNES(dtgvImportFromExcel.Columns(j), True, "Nb. Enfants", 110, False, 2)
-            ' The last argument is 2, as for identifier fields, but the format is the
-            ' three-decimal amount format. A numeric count of 2 therefore displays as "2.000",
-            ' using the culture's decimal separator.
-            dtgvImportFromExcel.Columns(j).DefaultCellStyle.Format = "# ##0.000"
+            ' A count shows no decimals, as the identifier type does.
+            dtgvImportFromExcel.Columns(j).DefaultCellStyle.Format = "# ##0"
             dtgvImportFromExcel.Columns(j).Name = "DET_ENFANTS"
         Catch ex As Exception
             MsgBox(ex.Message)

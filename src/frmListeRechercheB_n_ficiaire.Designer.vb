@@ -41,7 +41,7 @@ Partial Class frmListeRechercheBénéficiaire
         Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 120.0!))
         Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 120.0!))
         Me.TableLayoutPanel1.Controls.Add(Me.chkTousLesDossiers, 0, 3)
-        Me.TableLayoutPanel1.Controls.Add(Me.dtgvListeChoix, 1, 1)
+        Me.TableLayoutPanel1.Controls.Add(Me.dtgvListeChoix, 0, 2)
         Me.TableLayoutPanel1.Controls.Add(Me.btnValider, 2, 3)
         Me.TableLayoutPanel1.Controls.Add(Me.btnAnnuler, 1, 3)
         Me.TableLayoutPanel1.Controls.Add(Me.txtFiltre, 1, 0)

@@ -125,31 +125,31 @@ Public Class frmListeRechercheBénéficiaire
             Case "VTE_SUSPENSION"
 
                 ' Each field has its own Try, so a cell that cannot become text, such as DBNull,
-                ' leaves that box unchanged and the other fields are still filled.
+                ' empties that box and the other fields are still filled.
                 Try
                     ' This writes to the default instance of frmSaisieTrimestre, so that instance
                     ' must be the entry form the user has open.
                     frmSaisieTrimestre.txtNomPrenom.Text = dtgvListeChoix.Item(3, Indx).Value
                 Catch
-
+                    frmSaisieTrimestre.txtNomPrenom.Text = ""
                 End Try
 
                 Try
                     frmSaisieTrimestre.txtMatRALRENIANum.Text = dtgvListeChoix.Item(4, Indx).Value
                 Catch
-
+                    frmSaisieTrimestre.txtMatRALRENIANum.Text = ""
                 End Try
 
                 Try
                     frmSaisieTrimestre.txtMatRALRENIAClef.Text = dtgvListeChoix.Item(5, Indx).Value
                 Catch
-
+                    frmSaisieTrimestre.txtMatRALRENIAClef.Text = ""
                 End Try
 
                 Try
                     frmSaisieTrimestre.txtCIN.Text = dtgvListeChoix.Item(6, Indx).Value
                 Catch
-
+                    frmSaisieTrimestre.txtCIN.Text = ""
                 End Try
 
         End Select

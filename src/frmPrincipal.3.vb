@@ -155,7 +155,7 @@ Partial Public Class frmPrincipal
 
             My.Computer.Network.DownloadFile(myURL_version, mandone)
             myFile = New IO.StreamReader(mandone, False)
-            m_ligne_lue_distant = myFile.ReadToEnd()
+            m_ligne_lue_distant = myFile.ReadToEnd().Trim()
             m_ligne_lue_local = My.Application.Info.Version.ToString
 
             myFile.Close()

@@ -270,8 +270,8 @@ Partial Public Class frmPrincipal
             End If
         Next w01_i
         dtgvBénéficiaires.Height = 250
-        btnListeAnnuler.Location = New Point(40, dtgvBénéficiaires.Top + 40)
-        ' The dialog grows to fit the grid and the button placed above.
+        btnListeAnnuler.Location = New Point(40, dtgvBénéficiaires.Bottom + 40)
+        ' The dialog grows to fit the grid and the button placed below it.
         frmListeChoixBénéficiaires.AutoSize = True
 
     End Sub

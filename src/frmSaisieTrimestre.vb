@@ -349,7 +349,7 @@ Public Class frmSaisieTrimestre
                     ' File.CreateText replaces any existing file of that name and writes UTF-8. A
                     ' non-ASCII character in a name therefore takes more than one byte and moves
                     ' the byte positions of every field after it.
-                    Dim sw As StreamWriter = File.CreateText(SaveFileDialog1.FileName.ToString)
+                    Using sw As StreamWriter = File.CreateText(SaveFileDialog1.FileName.ToString)
                     For i = 0 To DTT03.Rows.Count - 1
                         Dim Enreg As DataRow = DTT03.Rows(i)
                         Dim PAGE As String = Strings.Right("000" & Enreg.Item("DET_PAGE"), 3)
@@ -369,7 +369,7 @@ Public Class frmSaisieTrimestre
                         Chaine = MATRICULE_RALRENIA & CODE_ETABLISSEMENT_PRINCIPAL & CODE_EXPLOITATION & CODE_TRIMESTRE & SUFFIXE_EXERCICE & PAGE & NUM & RALRENIA_SALARIE & CLEF_RALRENIA_SALARIE & NOM_PRENOM & CIN & BRUT & "          "
                         sw.WriteLine(Chaine)
                     Next
-                    sw.Close()
+                    End Using
                     MsgBox("Votre fichier " & SaveFileDialog1.FileName & " a été généré avec succès.", MsgBoxStyle.Information)
                     Try
                         '**************************************************************************************************************************************
@@ -658,46 +658,49 @@ Public Class frmSaisieTrimestre
             DTR02 = DETAIL_PDT_REC.Rows(0)
 
             txtNomPrenom.Text = DTR02("DET_NOM_PRENOM")
-            ' Each column is read in its own Try. Assigning DBNull to Text throws, and the empty
-            ' Catch leaves that box with its previous content while the other boxes still load.
+            ' Each column is read in its own Try. Assigning DBNull to Text throws, and the Catch
+            ' empties that box while the other boxes still load.
             Try
                 txtMatRALRENIANum.Text = DTR02("DET_RALRENIA_SALARIE")
             Catch
-
+                txtMatRALRENIANum.Text = ""
             End Try
             Try
                 txtMatRALRENIAClef.Text = DTR02("DET_RALRENIA_CLEF")
             Catch
-
+                txtMatRALRENIAClef.Text = ""
             End Try
             Try
                 txtCIN.Text = DTR02("DET_CIN")
             Catch
-
+                txtCIN.Text = ""
             End Try
             Try
                 txtNumInterne.Text = DTR02("DET_NUM_INTERNE")
             Catch
-
+                txtNumInterne.Text = ""
             End Try
             Try
                 ' Amounts are shown with three decimals and later read back with Double.TryParse
                 ' and CDbl. The displayed form must stay parseable under the current culture.
                 txtBrut1.Text = Format(DTR02("DET_SAL_BRUT1"), "# ##0.000")
             Catch
-
+                txtBrut1.Text = ""
             End Try
             Try
                 txtBrut2.Text = Format(DTR02("DET_SAL_BRUT2"), "# ##0.000")
             Catch
+                txtBrut2.Text = ""
             End Try
             Try
                 txtBrut3.Text = Format(DTR02("DET_SAL_BRUT3"), "# ##0.000")
             Catch
+                txtBrut3.Text = ""
             End Try
             Try
                 txtBrutTotal.Text = Format(DTR02("DET_SAL_TOTAL"), "# ##0.000")
             Catch
+                txtBrutTotal.Text = ""
             End Try
             ' btnValider_Click and btnAnnuler_Click test these captions to choose between modify
             ' and cancel behaviour.

@@ -79,6 +79,11 @@ Public Class DossiersTests
                APropos.txtEtabSecondaire.Text = "00"
                Assert.True(APropos.picBénéficiaireError.Visible And Not APropos.picBénéficiairesGood.Visible)
                APropos.btnValider.PerformClick()
+               ' An edit of the RALRENIA number or key keeps the wrong fiscal ID refused.
+               APropos.txtMatriculeRALRENIA.Text = "12345679"
+               APropos.btnValider.PerformClick()
+               APropos.txtClef.Text = "13"
+               APropos.btnValider.PerformClick()
                Remplir("")
                APropos.btnValider.PerformClick()
                Remplir("SOCIETE UN")
@@ -87,7 +92,7 @@ Public Class DossiersTests
                APropos.txtMatriculeRALRENIA.Text = "12345678"
                APropos.txtClef.Text = "1A"
                APropos.btnValider.PerformClick()
-               Assert.Equal({"Matricule fiscal erroné, veuillez le revoir.", "Veuillez remplir tous les champs nécessaires.", "Matricule fiscal erroné, veuillez le revoir.", "Matricule fiscal erroné, veuillez le revoir."}, Messages)
+               Assert.Equal({"Matricule fiscal erroné, veuillez le revoir.", "Matricule fiscal erroné, veuillez le revoir.", "Matricule fiscal erroné, veuillez le revoir.", "Veuillez remplir tous les champs nécessaires.", "Matricule fiscal erroné, veuillez le revoir.", "Matricule fiscal erroné, veuillez le revoir."}, Messages)
                Assert.Equal(0, ConnexionBDD.DTS(Base, "_001_SOCIETES").Tables(0).Rows.Count)
            End Sub)
     End Sub

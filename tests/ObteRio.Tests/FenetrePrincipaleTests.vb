@@ -60,6 +60,24 @@ Public Class FenetrePrincipaleTests
     End Sub
 
     <Fact>
+    Public Sub UneMiseANiveauEchoueeEstRepriseALOuvertureSuivante()
+        ' An old regime table without its key: its regimes can't be updated.
+        Sql(Base, "DROP TABLE _VERSIONS")
+        Sql(Base, "DROP TABLE _002_REGIMES")
+        Sql(Base, "CREATE TABLE _002_REGIMES (RGM_DOSSIER TEXT, RGM_ID_REGIME TEXT, RGM_ID_INTITULE TEXT, RGM_TAUX_SECURITE DOUBLE, RGM_TAUX_ACCIDENT DOUBLE, RGM_NON_SUPPRIMABLE BOOLEAN NOT NULL DEFAULT 0, RGM_NON_MODIFIABLE BOOLEAN NOT NULL DEFAULT 0)")
+        Sql(Base, "INSERT INTO _002_REGIMES (RGM_DOSSIER, RGM_ID_REGIME) VALUES ('D01', 'CNS')")
+        UnDossier("2024")
+        Ouvrir()
+        Ui(Sub() Assert.Equal(0, ConnexionBDD.DTS(Base, "_VERSIONS").Tables(0).Rows.Count))
+        Sql(Base, "CREATE UNIQUE INDEX CLEF__002_REGIMES ON _002_REGIMES (RGM_DOSSIER, RGM_ID_REGIME)")
+        Ouvrir()
+        Ui(Sub()
+               Assert.True(ConnexionBDD.DTS(Base, "_VERSIONS", "VERSION", "=", "2_900").Tables(0).Rows(0)("VALIDEE"))
+               Assert.Equal("0000", ConnexionBDD.DTS(Base, "_002_REGIMES", "RGM_ID_REGIME", "=", "CNS").Tables(0).Rows(0)("RGM_CODE_EXPLOITATION"))
+           End Sub)
+    End Sub
+
+    <Fact>
     Public Sub FermerLeDossierFermeSesFenetresEtSesMenus()
         UnDossier("2024")
         Ouvrir()

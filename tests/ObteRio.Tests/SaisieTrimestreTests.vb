@@ -102,12 +102,19 @@ Public Class SaisieTrimestreTests
 
     <Fact>
     Public Sub UneNouvelleLigneNeGardePasLaClefDeLaPrecedente()
+        Ligne("D01", "2024", "CNS", "T1", "000001", "A", 6)
+        Sql(Base, "INSERT INTO _003_DETAILS_ANNEXES (DET_DOSSIER, DET_EXERCICE, DET_ANNEXE, DET_TRIMESTRE, DET_NUM_ORDRE, DET_NOM_PRENOM) VALUES ('D01', '2024', 'CNS', 'T1', '000002', 'B')")
         OuvrirLeTrimestre(Function() Principal.mnuTrAnnexe1)
         Ui(Sub()
                Saisir("UN", "12", "1", "2", "3")
                Saisie.btnValider.PerformClick()
                Assert.Equal({"", "", "", ""}, {Saisie.txtNomPrenom.Text, Saisie.txtMatRALRENIANum.Text, Saisie.txtMatRALRENIAClef.Text, Saisie.txtCIN.Text})
                Saisir("DEUX", "", "1", "2", "3")
+               Assert.False(Saisie.btnValider.Enabled)
+               ' A line whose columns are empty, shown after another, keeps none of its values.
+               Saisie.txtNumOrdre.Text = "000001"
+               Saisie.txtNumOrdre.Text = "000002"
+               Assert.Equal({"B", "", "", ""}, {Saisie.txtNomPrenom.Text, Saisie.txtCIN.Text, Saisie.txtMatRALRENIAClef.Text, Saisie.txtBrutTotal.Text})
                Assert.False(Saisie.btnValider.Enabled)
            End Sub)
     End Sub
@@ -117,9 +124,11 @@ Public Class SaisieTrimestreTests
         Ligne("D01", "2023", "CNS", "T4", "000001", "BEN SALAH ALI", 1)
         Ligne("D01", "2024", "CNS", "T1", "000001", "TRABELSI MONA", 1)
         Ligne("D02", "2024", "CNS", "T1", "000001", "SALHI SAMI", 1)
+        Sql(Base, "UPDATE _003_DETAILS_ANNEXES SET DET_CIN = NULL WHERE DET_NOM_PRENOM = 'TRABELSI MONA'")
         OuvrirLeTrimestre(Function() Principal.mnuTrAnnexe1)
         Dim liste As frmListeRechercheBénéficiaire = Nothing
         Ui(Sub()
+               Saisie.txtCIN.Text = "01234567"
                Saisie.txtNomPrenom.Text = "SAL"
                Declencher(Saisie.txtNomPrenom, "OnKeyDown", New KeyEventArgs(Keys.F9))
                liste = ObteRio.My.MyProject.Forms.frmListeRechercheBénéficiaire
@@ -136,7 +145,8 @@ Public Class SaisieTrimestreTests
                Dim ligne As DataGridViewRow = liste.dtgvListeChoix.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(3).Value = "TRABELSI MONA")
                liste.dtgvListeChoix.CurrentCell = ligne.Cells(3)
                Declencher(liste.dtgvListeChoix, "OnDoubleClick", EventArgs.Empty)
-               Assert.Equal({"TRABELSI MONA", "123", "4", "5678"}, {Saisie.txtNomPrenom.Text, Saisie.txtMatRALRENIANum.Text, Saisie.txtMatRALRENIAClef.Text, Saisie.txtCIN.Text})
+               ' The beneficiary's empty CIN empties the box.
+               Assert.Equal({"TRABELSI MONA", "123", "4", ""}, {Saisie.txtNomPrenom.Text, Saisie.txtMatRALRENIANum.Text, Saisie.txtMatRALRENIAClef.Text, Saisie.txtCIN.Text})
            End Sub)
         Ui(Sub() Assert.True(liste.IsDisposed))
     End Sub
@@ -204,6 +214,14 @@ Public Class SaisieTrimestreTests
         ' Matricule, clef, exploitation, quarter, exercice, page, line, RALRENIA number and key, name (60), CIN, gross in thousandths, 10 spaces.
         Assert.Equal("01234567" & "08" & "0012" & "1" & "2024" & "002" & "01" & "00000123" & "04" & "NOM 13".PadRight(60) & "00005678" & "0001026870" & Space(10), lignes(12))
         Assert.Equal("001" & "12", lignes(11).Substring(19, 5))
+        ' A line without total stops the file there, closed on the lines before it.
+        Sql(Base, "UPDATE _003_DETAILS_ANNEXES SET DET_SAL_TOTAL = NULL WHERE DET_NOM_PRENOM = 'NOM 13'")
+        Ui(Sub()
+               FichierChoisi = fichier & ".2"
+               Saisie.btnGénérerTexte.PerformClick()
+           End Sub)
+        Assert.EndsWith("Erreur survenue à la ligne : 13", Messages(1))
+        Assert.Equal(12, IO.File.ReadAllLines(fichier & ".2").Length)
     End Sub
 
     <Fact>
