@@ -2,7 +2,7 @@ Module DiversRépétitifs
     ''' <summary>
     ''' The four OUVRIR routines differ only in quarter code, title number and highlighted button.
     ''' Disabling the menu and every quarter button keeps one entry form open at a time until
-    ''' FERMER_TRIMESTRE_1 re-enables them.
+    ''' FERMER_TRIMESTRE re-enables them.
     ''' </summary>
     Public Sub OUVRIR_TRIMESTRE_1()
         ' Set before Show so the form holds its quarter code when displayed.
@@ -56,10 +56,10 @@ Module DiversRépétitifs
 
 
     ''' <summary>
-    ''' Undoes any of the four OUVRIR routines, not only quarter 1: everything is re-enabled and
+    ''' Undoes any of the four OUVRIR routines: everything is re-enabled and
     ''' every quarter button takes the toolbar colour again.
     ''' </summary>
-    Public Sub FERMER_TRIMESTRE_1()
+    Public Sub FERMER_TRIMESTRE()
 
         frmPrincipal.mnuTraitements.Enabled = True
         frmPrincipal.tlstrpSaTrimestre1.Enabled = True

@@ -143,15 +143,15 @@ Partial Public Class frmImportExcel
                     NewRow02("DET_NUM_ORDRE") = Microsoft.VisualBasic.Right("000000" & CStr(x), 6)
                     'DET_RALRENIA_SALARIE
                     Try
-                        Dim numero_id As Object
+                        Dim id_valide As Object
                         ' The structure test only decides whether the journal gets a warning. The
                         ' number and key are stored even when the test returns False.
-                        numero_id = TEST_STRUCTURE_MATRICULE_RALRENIA(CStr(dtgvImportFromExcel("DET_RALRENIA_SALARIE", j).Value))
+                        id_valide = TEST_STRUCTURE_MATRICULE_RALRENIA(CStr(dtgvImportFromExcel("DET_RALRENIA_SALARIE", j).Value))
                         NewRow02("DET_RALRENIA_SALARIE") = MATRICULE_NUM(CStr(dtgvImportFromExcel("DET_RALRENIA_SALARIE", j).Value))
                         NewRow02("DET_RALRENIA_CLEF") = MATRICULE_CLEF(CStr(dtgvImportFromExcel("DET_RALRENIA_SALARIE", j).Value))
                         ' An invalid ID is not fatal: it is counted in erreur and the import goes
                         ' on. Only an exception in this block stops the import.
-                        If numero_id = False Then
+                        If id_valide = False Then
                             fichier = System.Environment.GetFolderPath(System.Environment.SpecialFolder.ApplicationData) _
                                             & "\Quanelor Consult\ObteRio\JI.txt"
                             sw = File.AppendText(fichier)
@@ -199,12 +199,12 @@ Partial Public Class frmImportExcel
                         Exit Sub
                     End Try
                     Try
-                        Dim numero_id As Object
+                        Dim id_valide As Object
                         ' Same rule as the RALRENIA number: a failed test is logged and counted, and
                         ' only an exception stops the import.
-                        numero_id = TEST_STRUCTURE_MF_COMPLETE("2", CStr(dtgvImportFromExcel("DET_CIN", j).Value))
+                        id_valide = TEST_STRUCTURE_MF_COMPLETE("2", CStr(dtgvImportFromExcel("DET_CIN", j).Value))
                         NewRow02("DET_CIN") = IDENTIFIANT_NUMERO("2", CStr(dtgvImportFromExcel("DET_CIN", j).Value))
-                        If numero_id = False Then
+                        If id_valide = False Then
                             fichier = System.Environment.GetFolderPath(System.Environment.SpecialFolder.ApplicationData) _
                                             & "\Quanelor Consult\ObteRio\JI.txt"
                             sw = File.AppendText(fichier)

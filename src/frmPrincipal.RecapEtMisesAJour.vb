@@ -142,19 +142,19 @@ Partial Public Class frmPrincipal
             Dim m_ligne_lue_local As String
             Dim m_ligne_lue_distant As String
             Dim myURL_version As String
-            Dim mandone As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\RALRENIA_Version.txt"
+            Dim myPath_version As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\RALRENIA_Version.txt"
             myURL_version = My.Settings.UrlServeurMAJ & "RALRENIA_Version.txt"
             Dim myFile As System.IO.StreamReader
 
             Try
                 ' The two-argument DownloadFile does not overwrite, so a leftover file from an
                 ' earlier check would make the download fail.
-                Kill(mandone)
+                Kill(myPath_version)
             Catch ex As Exception
             End Try
 
-            My.Computer.Network.DownloadFile(myURL_version, mandone)
-            myFile = New IO.StreamReader(mandone, False)
+            My.Computer.Network.DownloadFile(myURL_version, myPath_version)
+            myFile = New IO.StreamReader(myPath_version, False)
             m_ligne_lue_distant = myFile.ReadToEnd().Trim()
             m_ligne_lue_local = My.Application.Info.Version.ToString
 
@@ -162,7 +162,7 @@ Partial Public Class frmPrincipal
             myFile.Dispose()
 
             Try
-                Kill(mandone)
+                Kill(myPath_version)
             Catch ex As Exception
             End Try
 
@@ -170,7 +170,7 @@ Partial Public Class frmPrincipal
                 frmNotificationMAJ.Show()
             End If
 
-        Catch a As Exception
+        Catch ex As Exception
         End Try
     End Sub
 

@@ -19,7 +19,7 @@ Public Class frmSaisieTrimestre
     Public MATABLE As String
     Private TABLE_REGIME As String
     Private Sub frmSaisieTrimestre_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        FERMER_TRIMESTRE_1()
+        FERMER_TRIMESTRE()
     End Sub
     Public Sub New()
         InitializeComponent()
@@ -767,11 +767,11 @@ Public Class frmSaisieTrimestre
             Dim DTT06 As DataTable
             DTS06 = DTS(My.Settings.lblPathMDB, MATABLE, "DET_DOSSIER", "=", My.Settings.lblCodeDossier, "DET_EXERCICE", "=", My.Settings.lblExercice_En_Cours, "DET_ANNEXE", "=", cmbRégimePaie.Text, "DET_TRIMESTRE", "=", TRIMESTRE_FRM)
             DTT06 = DTS06.Tables(MATABLE)
-            Dim VAR01 As Integer
-            VAR01 = 0
-            ' VAR01 is 0, so this is true only for an empty quarter, which then starts at
+            Dim INDEXDEPART As Integer
+            INDEXDEPART = 0
+            ' INDEXDEPART is 0, so this is true only for an empty quarter, which then starts at
             ' "000001".
-            If VAR01 > DTT06.Rows.Count - 1 Then
+            If INDEXDEPART > DTT06.Rows.Count - 1 Then
                 txtNumOrdre.Text = "000001"
                 Exit Sub
             End If
@@ -855,9 +855,9 @@ Public Class frmSaisieTrimestre
         Dim DTT06 As DataTable
         DTS06 = DTS(My.Settings.lblPathMDB, MATABLE, "DET_DOSSIER", "=", My.Settings.lblCodeDossier, "DET_EXERCICE", "=", My.Settings.lblExercice_En_Cours, "DET_ANNEXE", "=", cmbRégimePaie.Text, "DET_TRIMESTRE", "=", TRIMESTRE_FRM)
         DTT06 = DTS06.Tables(MATABLE)
-        Dim VAR01 As Integer
-        VAR01 = 0
-        If VAR01 > DTT06.Rows.Count - 1 Then
+        Dim INDEXDEPART As Integer
+        INDEXDEPART = 0
+        If INDEXDEPART > DTT06.Rows.Count - 1 Then
             txtNumOrdre.Text = "000001"
         Else
             Dim lig As Long
