@@ -221,8 +221,7 @@ Public Class frmDeclare
             If GRILLE_REGIME.SelectedRows.Count > 0 Then
                 REGIME_NUM = MsgBox("Vous êtes sur le point de supprimer toute la sélection. Voulez-vous continuer?", MsgBoxStyle.YesNo)
 
-                ' 6 is the Yes answer.
-                If REGIME_NUM = 6 Then
+                If REGIME_NUM = MsgBoxResult.Yes Then
                     ' The grid is only reloaded after the loop, so selected row indexes stay valid
                     ' while it runs.
                     For COMPTE = GRILLE_REGIME.SelectedRows.Count - 1 To 0 Step -1

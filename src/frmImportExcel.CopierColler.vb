@@ -38,7 +38,7 @@ Partial Public Class frmImportExcel
             For i = 0 To strChar.Length - 1 Step 1
                 ' Dropping every CR turns Windows CRLF line ends into plain LF for the split
                 ' below, so the last cell of each row does not keep a trailing CR.
-                If strChar(i) <> Chr(13) Then
+                If strChar(i) <> ControlChars.Cr Then
                     str = str & strChar(i)
                 End If
             Next i

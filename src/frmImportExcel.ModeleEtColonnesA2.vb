@@ -175,9 +175,8 @@ Partial Public Class frmImportExcel
             If Me.dtgvImportFromExcel.SelectedRows.Count > 0 Then
                 '* Conserver
                 Rep = MsgBox("Vous êtes sur le point de supprimer toute la sélection. Voulez-vous continuer?", MsgBoxStyle.YesNo)
-                ' 6 is the value MsgBox returns for Yes. Any other answer leaves the grid
-                ' unchanged.
-                If Rep = 6 Then
+                ' Any answer other than Yes leaves the grid unchanged.
+                If Rep = vbYes Then
                     ' Walks the selection backwards because each RemoveAt shrinks SelectedRows.
                     ' Counting upwards would skip rows or run past the end of the collection.
                     For j = Me.dtgvImportFromExcel.SelectedRows.Count - 1 To 0 Step -1
