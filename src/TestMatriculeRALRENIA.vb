@@ -7,8 +7,6 @@ Module TestMatriculeRALRENIA
     ''' </summary>
     Function MATRICULE_NUM(ByVal IDENTIFIANT As String) As String
 
-        Dim MATRICULE_RALRENIA As String = ""
-
         ' Contrôle Alphanumérique ASCII
         IDENTIFIANT = CONVERTIR_ALPHANUMERIQUE_ASCII_SANS_ESPACES(IDENTIFIANT)
 
@@ -23,8 +21,6 @@ Module TestMatriculeRALRENIA
     ''' </summary>
     Function MATRICULE_CLEF(ByVal IDENTIFIANT As String) As String
 
-        Dim MATRICULE_RALRENIA As String = ""
-
         ' Contrôle Alphanumérique ASCII
         IDENTIFIANT = CONVERTIR_ALPHANUMERIQUE_ASCII_SANS_ESPACES(IDENTIFIANT)
 
@@ -35,7 +31,6 @@ Module TestMatriculeRALRENIA
     End Function
     Public Function TEST_STRUCTURE_MATRICULE_RALRENIA(ByVal IDENTIFIANT As String) As Boolean
 
-        Dim MATRICULE_RALRENIA As String = ""
         Dim MATRICULE_NUM As String = ""
         Dim MATRICULE_CLEF As String = ""
         Dim MATRICULE_EST_NUMERIQUE As Boolean = False

@@ -216,9 +216,7 @@ Public Class frmAPropos
 
         Dim ms As New IO.MemoryStream(buff)
 
-        Dim image As Image = Image.FromStream(ms)
-
-        Return image
+        Return Image.FromStream(ms)
 
     End Function
 

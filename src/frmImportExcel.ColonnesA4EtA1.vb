@@ -201,8 +201,8 @@ Partial Public Class frmImportExcel
         Try
             Dim j As Integer
             j = mouseLocation.ColumnIndex 'recuperer le nombre de colonne
-            ' The width is 150 here to fit the longer caption. The other long captions, at 249 and
-            ' 332, stay at 110.
+            ' The width is 150 here to fit the longer caption. The other long captions stay at
+            ' 110.
             GESTION_COLONNES(dtgvImportFromExcel.Columns(j), True, "Rémun. Act. N. Commerc. 15%", 150, False, 3)
             dtgvImportFromExcel.Columns(j).DefaultCellStyle.Format = "# ##0.000"
             dtgvImportFromExcel.Columns(j).Name = "DET_MONTANT_BRUT"

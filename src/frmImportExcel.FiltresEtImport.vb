@@ -95,12 +95,10 @@ Partial Public Class frmImportExcel
                 If tblTable01.Rows.Count - 1 < 0 Then
                     x = 1
                 Else
-                    Dim lg As Long
                     ' The next order number is the last six characters of the last existing
                     ' DET_NUM_ORDRE plus one, e.g. "000041" gives 42. This depends on the last
                     ' returned row holding the highest number.
-                    lg = CLng(CDbl(Microsoft.VisualBasic.Right(CStr(tblTable01.Rows(tblTable01.Rows.Count - 1)("DET_NUM_ORDRE")), 6)) + 1)
-                    x = lg
+                    x = CLng(CDbl(Microsoft.VisualBasic.Right(CStr(tblTable01.Rows(tblTable01.Rows.Count - 1)("DET_NUM_ORDRE")), 6)) + 1)
                 End If
                 ' Moved back one because the loop increments before use, so the first imported row
                 ' gets exactly the value computed above.
@@ -382,7 +380,6 @@ Partial Public Class frmImportExcel
             ' UseShellExecute lets the shell open the template with the program associated with
             ' its extension.
             p.WindowStyle = ProcessWindowStyle.Normal
-            Dim selected As String = ANNEXE
             p.FileName = System.Environment.GetFolderPath(System.Environment.SpecialFolder.ApplicationData) _
                         & "\Quanelor Consult\ObteRio\Templates\Modèle de saisie RALRENIA.xlt"
             p.UseShellExecute = True

@@ -34,7 +34,7 @@ Public Class frmRéférencement
 
         Dim Lettre As String = Microsoft.VisualBasic.Left(System.Environment.GetCommandLineArgs(0), 3)
         Dim Serial As Double = Math.Abs(NumSerieDisqueDur.RecupIdHdd(Lettre))
-        lblApplication.Text = My.Application.Info.AssemblyName.ToString
+        lblApplication.Text = My.Application.Info.AssemblyName
         lblApplication.ForeColor = Drawing.Color.Brown
         lblVersion.Text = "Version " & My.Application.Info.Version.ToString
         lblVersion.ForeColor = Drawing.Color.Blue

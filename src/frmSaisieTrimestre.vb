@@ -349,7 +349,7 @@ Public Class frmSaisieTrimestre
                     ' File.CreateText replaces any existing file of that name and writes UTF-8. A
                     ' non-ASCII character in a name therefore takes more than one byte and moves
                     ' the byte positions of every field after it.
-                    Using sw As StreamWriter = File.CreateText(SaveFileDialog1.FileName.ToString)
+                    Using sw As StreamWriter = File.CreateText(SaveFileDialog1.FileName)
                     For i = 0 To DTT03.Rows.Count - 1
                         Dim Enreg As DataRow = DTT03.Rows(i)
                         Dim PAGE As String = Strings.Right("000" & Enreg.Item("DET_PAGE"), 3)
