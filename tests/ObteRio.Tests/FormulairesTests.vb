@@ -1,5 +1,6 @@
 ''' <summary>
-''' The seven windows of issue 4, each opened from the main window and worked through its controls.
+''' The exercise, database path, backup, import journal, import format, update and installer windows,
+''' each opened from the main window and worked through its controls.
 ''' </summary>
 Public Class FormulairesTests
     Inherits TestFenetres
