@@ -165,7 +165,7 @@ Partial Public Class frmRecapTrimestre
                 'MODE DE PAIEMENT
                 Try
                     'SI ENREGISTRMT contenant tags, alors ramener
-                    cmbModePaiement.Text = DTR_TRIMESTRES("TRM_PAIEMENT_MODE")
+                    cmbModePaiement.SelectedIndex = cmbModePaiement.FindStringExact(DTR_TRIMESTRES("TRM_PAIEMENT_MODE").ToString)
 
                 Catch ex As Exception
 

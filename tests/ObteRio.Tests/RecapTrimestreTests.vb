@@ -60,6 +60,11 @@ Public Class RecapTrimestreTests
                recap.cmbRégimePaie.Text = "SIVP"
                Dim sivp As DataRow = Trimestres().Select("TRM_ANNEXE = 'SIVP'").Single()
                Assert.Equal({0.0, "", "", ""}, {sivp("TRM_APAYER_PENALITES"), sivp("TRM_PAIEMENT_MODE"), sivp("TRM_PAIEMENT_CHQ_NUM"), sivp("TRM_FAIT_A")})
+               ' Saved rows reload their own payment mode: CNS its cheque, SIVP none.
+               recap.cmbRégimePaie.Text = "CNS"
+               Assert.Equal("Chèque", recap.cmbModePaiement.Text)
+               recap.cmbRégimePaie.Text = "SIVP"
+               Assert.Equal(-1, recap.cmbModePaiement.SelectedIndex)
                recap.btnAnnuler.PerformClick()
            End Sub)
         Ui(Sub()
